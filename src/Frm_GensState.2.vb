@@ -1,0 +1,402 @@
+Imports APC.Common
+
+Partial Public Class Frm_GensState
+  Inherits System.Windows.Forms.Form
+
+  Dim ConfigSensorStr() As String
+  Dim InputStr() As String  '输入
+  Dim OutputStr() As String   '输出
+  Dim WHStr() As String
+  Dim AlarmLbl() As String
+  Dim FlexibleFlowUnit As String 'Flexible display flow unit
+
+  Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+  Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+  Friend WithEvents ListBox5 As System.Windows.Forms.ListBox
+  Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+  Friend WithEvents Lbl_Alarm3 As System.Windows.Forms.Label
+  Friend WithEvents ListBox2 As System.Windows.Forms.ListBox
+  Friend WithEvents Lbl_Alarm4 As System.Windows.Forms.Label
+  Friend WithEvents ListBox3 As System.Windows.Forms.ListBox
+  Friend WithEvents Lbl_Alarm5 As System.Windows.Forms.Label
+  Friend WithEvents ListBox4 As System.Windows.Forms.ListBox
+  Friend WithEvents Lbl_Alarm1 As System.Windows.Forms.Label
+  Friend WithEvents Lbl_Alarm2 As System.Windows.Forms.Label
+  Friend WithEvents Pic_Stop As System.Windows.Forms.PictureBox
+  Friend WithEvents Panel_Input As System.Windows.Forms.Panel
+  Friend WithEvents LblC_45 As System.Windows.Forms.Label
+  Friend WithEvents LblC_44 As System.Windows.Forms.Label
+  Friend WithEvents LblC_43 As System.Windows.Forms.Label
+  Friend WithEvents LblC_41 As System.Windows.Forms.Label
+  Friend WithEvents LblC_42 As System.Windows.Forms.Label
+  Friend WithEvents Pic_Oil As System.Windows.Forms.PictureBox
+  Friend WithEvents Btn_62 As System.Windows.Forms.Button
+  Friend WithEvents Btn_52 As System.Windows.Forms.Button
+  Friend WithEvents Btn_42 As System.Windows.Forms.Button
+  Friend WithEvents Btn_32 As System.Windows.Forms.Button
+  Friend WithEvents Btn_22 As System.Windows.Forms.Button
+  Friend WithEvents Btn_12 As System.Windows.Forms.Button
+  Friend WithEvents Btn_61 As System.Windows.Forms.Button
+  Friend WithEvents Btn_51 As System.Windows.Forms.Button
+  Friend WithEvents Btn_41 As System.Windows.Forms.Button
+  Friend WithEvents Btn_31 As System.Windows.Forms.Button
+  Friend WithEvents Btn_21 As System.Windows.Forms.Button
+  Friend WithEvents Btn_11 As System.Windows.Forms.Button
+  Friend WithEvents Panel_Output As System.Windows.Forms.Panel
+  Friend WithEvents LblC_86 As System.Windows.Forms.Label
+  Friend WithEvents LblC_85 As System.Windows.Forms.Label
+  Friend WithEvents LblC_84 As System.Windows.Forms.Label
+  Friend WithEvents LblC_83 As System.Windows.Forms.Label
+  Friend WithEvents LblC_81 As System.Windows.Forms.Label
+  Friend WithEvents LblC_82 As System.Windows.Forms.Label
+  Friend WithEvents Pic_Start As System.Windows.Forms.PictureBox
+  Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+  Friend WithEvents Panel_State As System.Windows.Forms.Panel
+  Friend WithEvents LblV_102 As System.Windows.Forms.Label
+  Friend WithEvents LblV_101 As System.Windows.Forms.Label
+  Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+  Friend WithEvents Timer1 As System.Windows.Forms.Timer
+  Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+  Friend WithEvents LblC_1203 As System.Windows.Forms.Label
+  Friend WithEvents LblC_1202 As System.Windows.Forms.Label
+  Friend WithEvents LblC_1205 As System.Windows.Forms.Label
+  Friend WithEvents LblC_1204 As System.Windows.Forms.Label
+  Friend WithEvents LblC_1201 As System.Windows.Forms.Label
+  Friend WithEvents LblC_25 As System.Windows.Forms.Label
+  Friend WithEvents LblC_24 As System.Windows.Forms.Label
+  Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+  Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+  Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+
+#Region "构造函数"
+  ''' <summary>
+  ''' Takes the localized input name for this config value, drops its first 3 characters and
+  ''' prefixes ID. Every table entry must have at least 3 characters, or Mid raises for a negative
+  ''' length. For example, a 10-character entry keeps characters 4 to 10.
+  ''' </summary>
+  Private Function GetInputString(ByVal Index As Mod_Enum_615.Config_2500, ByVal MonitorStr As String, ByVal ID As Byte) As String
+    Dim str As String
+    If Language = _Language.Chinese Then
+      str = Input_C(BigConfig_2500.ConfigList(Index).ModValue)
+    ElseIf Language = _Language.ChineseTraditional Then
+      str = Input_TW(BigConfig_2500.ConfigList(Index).ModValue)
+    Else
+      str = Input_E(BigConfig_2500.ConfigList(Index).ModValue)
+    End If
+    str = ID & "  " & Mid(str, 4, str.Length - 3)
+    ' A config value of 0 shows MonitorStr instead, unless MonitorStr is blank or spaces.
+    If BigConfig_2500.ConfigList(0 + Index).ModValue = 0 Then
+      Return IIf(Trim(MonitorStr) = "", str, ID & "  " & MonitorStr)
+    Else
+      Return str
+    End If
+  End Function
+  Private Function GetOutputString(ByVal Index As Mod_Enum_615.Config_3000, ByVal ID As Byte) As String
+    Dim str As String
+    If Language = _Language.Chinese Then
+      str = Output_C(BigConfig_3000.ConfigList(Index).ModValue)
+    ElseIf Language = _Language.ChineseTraditional Then
+      str = Output_TW(BigConfig_3000.ConfigList(Index).ModValue)
+    Else
+      str = Output_E(BigConfig_3000.ConfigList(Index).ModValue)
+    End If
+    ' Output names drop 4 leading characters, not 3, so output table entries need at least 4
+    ' characters.
+    str = ID & "  " & Mid(str, 5, str.Length - 4)
+    Return str
+  End Function
+  ''' <summary>
+  ''' 远程操作显示按钮
+  ''' </summary>
+  ''' <param name="Index">index of config</param>
+  ''' <param name="btn1">button start</param>
+  ''' <param name="btn2">button stop</param>
+  Private Sub RemoteOutput(ByVal Index As Mod_Enum_615.Config_3000, ByVal btn1 As Button, ByVal btn2 As Button)
+    ' The on/off button pair is shown only when this output is configured as value 26.
+    If BigConfig_3000.ConfigList(Index).ModValue = 26 Then
+      btn1.Visible = True
+      btn2.Visible = True
+    Else
+      btn1.Visible = False
+      btn2.Visible = False
+    End If
+  End Sub
+  ''' <summary>
+  ''' Shows one configurable sensor in LblV. If its sensor type or curve type is 0, both labels are
+  ''' disabled and the value shows "- - -".
+  ''' </summary>
+  Private Sub ReadConfigSensor(ByVal SensorType As Mod_Enum_615.Config_2000, ByVal CurveType As Mod_Enum_615.Config_2000, _
+    ByVal CurveUnit As Mod_Enum_615.Config_2000, ByVal SensorValue As JianKong, ByVal LblC As Label, ByVal LblV As Label)
+    If (BigConfig_2000.ConfigList(SensorType).ModValue = 0 Or BigConfig_2000.ConfigList(CurveType).ModValue = 0) Then
+      LblC.Enabled = False
+      LblV.Enabled = False
+      LblV.Text = "- - -"
+    Else
+      ' FlexibleFlowUnit is set only for type 4 with unit 0 or 1. Any other unit keeps the value
+      ' left by an earlier call, because the field is shared by every sensor.
+      If (BigConfig_2000.ConfigList(SensorType).ModValue = 4 And BigConfig_2000.ConfigList(CurveUnit).ModValue = 0) Then
+        FlexibleFlowUnit = "m³/h"
+      ElseIf (BigConfig_2000.ConfigList(SensorType).ModValue = 4 And BigConfig_2000.ConfigList(CurveUnit).ModValue = 1) Then
+        FlexibleFlowUnit = "L/s"
+      End If
+      LblC.Enabled = True
+      LblV.Enabled = True
+      ' Types 5 and 6 format like type 2, and type 7 formats like type 3. A type above 7 leaves
+      ' LblV.Text unchanged.
+      Select Case BigConfig_2000.ConfigList(SensorType).ModValue
+        'Exhaust_Temp
+        Case 1
+          ' &H7FFF and &H7FFE are shown as the "++++" and "####" markers in place of a number.
+          ' Every case tests them before converting.
+          If RealTimeData(SensorValue) = &H7FFF Then
+            LblV.Text = "++++°C,++++°F"
+          ElseIf RealTimeData(SensorValue) = &H7FFE Then
+            LblV.Text = "####°C,####°F"
+          Else
+            ' Fahrenheit is 32 + C * 1.8, rounded to a whole number by "###". For example, 100
+            ' shows "100°C,212°F" and 21 shows "21°C,70°F".
+            LblV.Text = Cint16(RealTimeData(SensorValue)) & "°C," & Format(32 + CDbl(Cint16(RealTimeData(SensorValue))) * 1.8, "###") & "°F"
+          End If
+          'Turbo_Press
+        Case 2
+          If RealTimeData(SensorValue) = &H7FFF Then
+            LblV.Text = "++++kPa,++++Bar,++++Psi"
+          ElseIf RealTimeData(SensorValue) = &H7FFE Then
+            LblV.Text = "####kPa,####Bar,####Psi"
+          Else
+            ' 1 Bar = 100 kPa and 1 kPa ≈ 0.145 Psi. For example, 250 shows
+            ' "250kPa,2.50Bar,36.25Psi".
+            LblV.Text = RealTimeData(SensorValue) & "kPa," & Format(RealTimeData(SensorValue) / 100, "0.00") & "Bar," & Format(RealTimeData(SensorValue) * 0.145, "0.00") & "Psi"
+          End If
+          'Battery
+        Case 3
+          If RealTimeData(SensorValue) = &H7FFF Then
+            LblV.Text = "++++%"
+          ElseIf RealTimeData(SensorValue) = &H7FFE Then
+            LblV.Text = "####%"
+          Else
+            LblV.Text = RealTimeData(SensorValue) & "%"
+          End If
+          'Flexible Flow
+        Case 4
+          If RealTimeData(SensorValue) = &H7FFF Then
+            LblV.Text = "++++" & FlexibleFlowUnit
+          ElseIf RealTimeData(SensorValue) = &H7FFE Then
+            LblV.Text = "####" & FlexibleFlowUnit
+          Else
+            LblV.Text = RealTimeData(SensorValue) & FlexibleFlowUnit
+          End If
+          'Air pressure
+        Case 5
+          If RealTimeData(SensorValue) = &H7FFF Then
+            LblV.Text = "++++kPa,++++Bar,++++Psi"
+          ElseIf RealTimeData(SensorValue) = &H7FFE Then
+            LblV.Text = "####kPa,####Bar,####Psi"
+          Else
+            LblV.Text = RealTimeData(SensorValue) & "kPa," & Format(RealTimeData(SensorValue) / 100, "0.00") & "Bar," & Format(RealTimeData(SensorValue) * 0.145, "0.00") & "Psi"
+          End If
+        Case 6
+          If RealTimeData(SensorValue) = &H7FFF Then
+            LblV.Text = "++++kPa,++++Bar,++++Psi"
+          ElseIf RealTimeData(SensorValue) = &H7FFE Then
+            LblV.Text = "####kPa,####Bar,####Psi"
+          Else
+            LblV.Text = RealTimeData(SensorValue) & "kPa," & Format(RealTimeData(SensorValue) / 100, "0.00") & "Bar," & Format(RealTimeData(SensorValue) * 0.145, "0.00") & "Psi"
+          End If
+        Case 7
+          If RealTimeData(SensorValue) = &H7FFF Then
+            LblV.Text = "++++%"
+          ElseIf RealTimeData(SensorValue) = &H7FFE Then
+            LblV.Text = "####%"
+          Else
+            LblV.Text = RealTimeData(SensorValue) & "%"
+          End If
+      End Select
+    End If
+  End Sub
+  ''' <summary>
+  ''' Resets every reading, picture and caption to its idle state. Each listed group box may hold
+  ''' only Labels, and each panel only PictureBoxes, because For Each casts every child and raises
+  ''' on any other control type.
+  ''' </summary>
+  Private Sub InitView()
+    For Each ctrl As Label In GroupBox1.Controls
+      If ctrl.Name.StartsWith("LblV") Then
+        ctrl.Text = "- - -"
+      End If
+    Next
+    For Each ctrl As Label In GroupBox2.Controls
+      If ctrl.Name.StartsWith("LblV") Then
+        ctrl.Text = "- - -"
+      End If
+    Next
+    For Each ctrl As Label In GroupBox3.Controls
+      If ctrl.Name.StartsWith("LblV") Then
+        ctrl.Text = "- - -"
+      End If
+    Next
+    For Each ctrl As Label In GroupBox5.Controls
+      If ctrl.Name.StartsWith("LblV") Then
+        ctrl.Text = "- - -"
+      End If
+    Next
+    For Each ctrl As Label In GroupBox6.Controls
+      If ctrl.Name.StartsWith("LblV") Then
+        ctrl.Text = "- - -"
+      End If
+    Next
+    For Each ctrl As Label In GroupBox7.Controls
+      If ctrl.Name.StartsWith("LblV") Then
+        ctrl.Text = "- - -"
+      End If
+    Next
+    For Each ctrl As Label In GroupBox11.Controls
+      If ctrl.Name.StartsWith("LblV") Then
+        ctrl.Text = "- - -"
+      End If
+    Next
+
+    For Each ctrl As Label In GroupBox12.Controls
+      If ctrl.Name.StartsWith("LblV") Then
+        ctrl.Text = "- - -"
+      End If
+    Next
+
+    LblV_101.Text = "XX-XX-XX"
+    LblV_102.Text = "XX:XX:XX"
+
+    For Each ctrl As PictureBox In Panel_Input.Controls
+      ctrl.Image = My.Resources.开关_断
+    Next
+    Pic_Stop.Image = My.Resources.急停_断
+    For Each ctrl As PictureBox In Panel_Output.Controls
+      ctrl.Image = My.Resources.LED暗
+    Next
+    Pic_Oil.Image = My.Resources.LED暗
+    Pic_Start.Image = My.Resources.LED暗
+    For Each ctrl As PictureBox In Panel_State.Controls
+      ctrl.Image = My.Resources.LED暗
+    Next
+
+    ' The captions come from the arrays filled in Frm_GensState_Load, so that load must run first.
+    LblC_41.Text = InputStr(0)
+    LblC_42.Text = InputStr(1)
+    LblC_43.Text = InputStr(2)
+    LblC_44.Text = InputStr(3)
+    LblC_45.Text = InputStr(4)
+
+    LblC_81.Text = OutputStr(0)
+    LblC_82.Text = OutputStr(1)
+    LblC_83.Text = OutputStr(2)
+    LblC_84.Text = OutputStr(3)
+    LblC_85.Text = OutputStr(4)
+    LblC_86.Text = OutputStr(5)
+
+    LblC_1201.Text = WHStr(0)
+    LblC_1202.Text = WHStr(1)
+    LblC_1203.Text = WHStr(2)
+    LblC_1204.Text = WHStr(3)
+    LblC_1205.Text = WHStr(4)
+
+    ListBox1.Visible = False
+    ListBox2.Visible = False
+    ListBox3.Visible = False
+    ListBox4.Visible = False
+    ListBox5.Visible = False
+
+    Lbl_Alarm1.Visible = False
+    Lbl_Alarm2.Visible = False
+    Lbl_Alarm3.Visible = False
+    Lbl_Alarm4.Visible = False
+    Lbl_Alarm5.Visible = False
+  End Sub
+#End Region
+
+#Region "加载"
+  Private Sub Frm_GensState_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Timer1.Enabled = True
+    ' Linguister runs before the captions are captured, so InputStr, OutputStr, AlarmLbl and WHStr
+    ' keep the current language's text for InitView to restore.
+    Linguister()
+    ConfigSensorStr(0) = LblC_24.Text
+    ConfigSensorStr(1) = LblC_25.Text
+
+    InputStr(0) = LblC_41.Text
+    InputStr(1) = LblC_42.Text
+    InputStr(2) = LblC_43.Text
+    InputStr(3) = LblC_44.Text
+    InputStr(4) = LblC_45.Text
+
+    OutputStr(0) = LblC_81.Text
+    OutputStr(1) = LblC_82.Text
+    OutputStr(2) = LblC_83.Text
+    OutputStr(3) = LblC_84.Text
+    OutputStr(4) = LblC_85.Text
+    OutputStr(5) = LblC_86.Text
+
+    AlarmLbl(0) = Lbl_Alarm1.Text
+    AlarmLbl(1) = Lbl_Alarm2.Text
+    AlarmLbl(2) = Lbl_Alarm3.Text
+    AlarmLbl(3) = Lbl_Alarm4.Text
+    AlarmLbl(4) = Lbl_Alarm5.Text
+
+    WHStr(0) = LblC_1201.Text
+    WHStr(1) = LblC_1202.Text
+    WHStr(2) = LblC_1203.Text
+    WHStr(3) = LblC_1204.Text
+    WHStr(4) = LblC_1205.Text
+  End Sub
+#End Region
+
+#Region "远程控制"
+  ''' <summary>
+  ''' One handler serves all twelve buttons. Buttons ending in 1 leave RemoteContorlFlag at 1, and
+  ''' buttons ending in 2 set it to 0. Both buttons of a row send the same RemoteControl code, from
+  ''' 21 for row 1 to 26 for row 6, so the flag alone tells on from off.
+  ''' </summary>
+  Private Sub Btn_11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Try
+      Dim tempBtn As Button = CType(sender, Button)
+      RemoteContorlFlag = 1
+      ' A WorkNum of 4 is kept, and every other value becomes 3.
+      If WorkNum <> 4 Then WorkNum = 3 '手动
+      Select Case tempBtn.Name
+        Case Btn_11.Name
+          ComCmd.RemoteControl = 21
+        Case Btn_12.Name
+          RemoteContorlFlag = 0
+          ComCmd.RemoteControl = 21
+        Case Btn_21.Name
+          ComCmd.RemoteControl = 22
+        Case Btn_22.Name
+          RemoteContorlFlag = 0
+          ComCmd.RemoteControl = 22
+        Case Btn_31.Name
+          ComCmd.RemoteControl = 23
+        Case Btn_32.Name
+          RemoteContorlFlag = 0
+          ComCmd.RemoteControl = 23
+        Case Btn_41.Name
+          ComCmd.RemoteControl = 24
+        Case Btn_42.Name
+          RemoteContorlFlag = 0
+          ComCmd.RemoteControl = 24
+        Case Btn_51.Name
+          ComCmd.RemoteControl = 25
+        Case Btn_52.Name
+          RemoteContorlFlag = 0
+          ComCmd.RemoteControl = 25
+        Case Btn_61.Name
+          ComCmd.RemoteControl = 26
+        Case Btn_62.Name
+          RemoteContorlFlag = 0
+          ComCmd.RemoteControl = 26
+      End Select
+    Catch ex As Exception
+      ' Any exception, including a sender that is not a Button, is reported in a message box and
+      ' ends the handler without further action.
+      MsgBox(ex.ToString)
+    End Try
+  End Sub
+#End Region
+End Class
