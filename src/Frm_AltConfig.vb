@@ -151,7 +151,7 @@ Public Class Frm_AltConfig
             EditConfig_10.CName = "Can调速中心点(SW1)"
             EditConfig_11.CName = "Can调速中心点(SW1)"
             EditConfig_12.CName = "Can调速中心点(SW1)"
-        ElseIf APC.Common.Language = APC.Common._Language.Traditional Then
+        ElseIf APC.Common.Language = APC.Common._Language.ChineseTraditional Then
             GroupBox1.Text = "選擇性配置1"
             GroupBox2.Text = "選擇性配置2"
             GroupBox3.Text = "選擇性配置3"

@@ -3,11 +3,11 @@ Imports APC.Common
 Partial Public Class Frm_GensState
   Inherits System.Windows.Forms.Form
 
-  Dim ConfigSensorStr() As String
-  Dim InputStr() As String  '输入
-  Dim OutputStr() As String   '输出
-  Dim WHStr() As String
-  Dim AlarmLbl() As String
+  Dim ConfigSensorStr(1) As String
+  Dim InputStr(4) As String  '输入
+  Dim OutputStr(5) As String   '输出
+  Dim WHStr(4) As String
+  Dim AlarmLbl(4) As String
   Dim FlexibleFlowUnit As String 'Flexible display flow unit
 
   Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
@@ -313,7 +313,7 @@ Partial Public Class Frm_GensState
 #End Region
 
 #Region "加载"
-  Private Sub Frm_GensState_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Frm_GensState_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Timer1.Enabled = True
     ' Linguister runs before the captions are captured, so InputStr, OutputStr, AlarmLbl and WHStr
     ' keep the current language's text for InitView to restore.
@@ -346,6 +346,96 @@ Partial Public Class Frm_GensState
     WHStr(3) = LblC_1204.Text
     WHStr(4) = LblC_1205.Text
   End Sub
+  ''' <summary>
+  ''' Sets every fixed caption (group boxes, LblC_* captions, alarm titles, buttons) in the current language.
+  ''' </summary>
+  Private Sub Linguister()
+    GroupBox1.Text = LangText("运行参数", "運行參數", "Running data")
+    GroupBox2.Text = LangText("时钟", "時鐘", "Clock")
+    GroupBox3.Text = LangText("排气阀", "排氣閥", "Exhaust valve")
+    GroupBox4.Text = LangText("输入", "輸入", "Inputs")
+    GroupBox5.Text = LangText("运行统计", "運行統計", "Run counters")
+    GroupBox6.Text = LangText("蒸汽阻尼", "蒸汽阻尼", "Steam damper")
+    GroupBox7.Text = LangText("流量", "流量", "Flow")
+    GroupBox8.Text = LangText("输出", "輸出", "Outputs")
+    GroupBox9.Text = LangText("远程状态", "遠程狀態", "Remote state")
+    GroupBox11.Text = LangText("机组状态", "機組狀態", "Unit state")
+    GroupBox12.Text = LangText("维护", "維護", "Maintenance")
+
+    LblC_11.Text = LangText("转速", "轉速", "Speed")
+    LblC_12.Text = LangText("供电电压U", "供電電壓U", "Supply voltage U")
+    LblC_13.Text = LangText("供电电压V", "供電電壓V", "Supply voltage V")
+    LblC_20.Text = LangText("进排气温度", "進排氣溫度", "Inlet/exhaust temp.")
+    LblC_21.Text = LangText("进气阀位置", "進氣閥位置", "Valve position")
+    LblC_22.Text = LangText("进排气压力", "進排氣壓力", "Inlet/exhaust pressure")
+    LblC_23.Text = LangText("吸气压力", "吸氣壓力", "Suction pressure")
+    LblC_24.Text = LangText("可编程传感器5", "可編程傳感器5", "Flexible sensor 5")
+    LblC_25.Text = LangText("可编程传感器6", "可編程傳感器6", "Flexible sensor 6")
+
+    LblC_31.Text = LangText("轴封排气压力", "軸封排氣壓力", "Shaft-seal exhaust pressure")
+    LblC_32.Text = LangText("排气阀出口温度", "排氣閥出口溫度", "Valve outlet temp.")
+    LblC_33.Text = LangText("缸盖排气温度", "缸蓋排氣溫度", "Cylinder-head exhaust temp.")
+    LblC_34.Text = LangText("水入口温度", "水入口溫度", "Water inlet temp.")
+    LblC_35.Text = LangText("水出口温度", "水出口溫度", "Water outlet temp.")
+    LblC_36.Text = LangText("水入口压力", "水入口壓力", "Water inlet pressure")
+    LblC_37.Text = LangText("进气阀位置2", "進氣閥位置2", "Valve position 2")
+    LblC_38.Text = LangText("小一缸排气压力", "小一缸排氣壓力", "Cylinder exhaust pressure")
+    LblC_39.Text = LangText("油滴率", "油滴率", "Oil drip rate")
+    LblC_310.Text = LangText("油滴消耗总量", "油滴消耗總量", "Oil drip total")
+    LblC_311.Text = LangText("驱动电流", "驅動電流", "Drive current")
+
+    LblC_51.Text = LangText("运行时间", "運行時間", "Run time")
+    LblC_52.Text = LangText("启动次数", "啟動次數", "Start count")
+    LblC_53.Text = LangText("总排气量", "總排氣量", "Total exhaust volume")
+    LblC_61.Text = LangText("蒸汽阻尼计时", "蒸汽阻尼計時", "Steam-damper timer")
+    LblC_62.Text = LangText("蒸汽阻尼累计", "蒸汽阻尼累計", "Steam-damper total")
+    LblC_71.Text = LangText("瞬时流量", "瞬時流量", "Instantaneous flow")
+    LblC_72.Text = LangText("沉积深度", "沉積深度", "Deposit depth")
+    LblC_111.Text = LangText("机组状态", "機組狀態", "Unit state")
+    LblC_112.Text = LangText("状态计时", "狀態計時", "State timer")
+    LblC_113.Text = LangText("远程启动", "遠程啟動", "Remote start")
+    LblC_114.Text = LangText("远程启动计时", "遠程啟動計時", "Remote start timer")
+
+    LblC_1201.Text = LangText("维护1", "維護1", "Maintenance 1")
+    LblC_1202.Text = LangText("维护2", "維護2", "Maintenance 2")
+    LblC_1203.Text = LangText("维护3", "維護3", "Maintenance 3")
+    LblC_1204.Text = LangText("维护4", "維護4", "Maintenance 4")
+    LblC_1205.Text = LangText("维护5", "維護5", "Maintenance 5")
+
+    LblC_41.Text = LangText("输入口1", "輸入口1", "Input 1")
+    LblC_42.Text = LangText("输入口2", "輸入口2", "Input 2")
+    LblC_43.Text = LangText("输入口3", "輸入口3", "Input 3")
+    LblC_44.Text = LangText("输入口4", "輸入口4", "Input 4")
+    LblC_45.Text = LangText("输入口5", "輸入口5", "Input 5")
+    LblC_Stop.Text = LangText("急停", "急停", "Emergency stop")
+    LblC_81.Text = LangText("输出口1", "輸出口1", "Output 1")
+    LblC_82.Text = LangText("输出口2", "輸出口2", "Output 2")
+    LblC_83.Text = LangText("输出口3", "輸出口3", "Output 3")
+    LblC_84.Text = LangText("输出口4", "輸出口4", "Output 4")
+    LblC_85.Text = LangText("输出口5", "輸出口5", "Output 5")
+    LblC_86.Text = LangText("输出口6", "輸出口6", "Output 6")
+    LblC_Oil.Text = LangText("预加油阀", "預加油閥", "Pre-lube valve")
+    LblC_Start.Text = LangText("启动排污阀", "啟動排污閥", "Start drain valve")
+
+    LblC_State1.Text = LangText("远程输入口7", "遠程輸入口7", "Remote input 7")
+    LblC_State2.Text = LangText("远程输入口6", "遠程輸入口6", "Remote input 6")
+    LblC_State3.Text = LangText("备用", "備用", "Spare")
+    LblC_State4.Text = LangText("远程继电器输出口6", "遠程繼電器輸出口6", "Remote relay output 6")
+    LblC_State5.Text = LangText("远程继电器输出口1", "遠程繼電器輸出口1", "Remote relay output 1")
+
+    Lbl_Alarm1.Text = LangText("停机报警", "停機報警", "Shutdown")
+    Lbl_Alarm2.Text = LangText("散热停机", "散熱停機", "Cool-down shutdown")
+    Lbl_Alarm3.Text = LangText("故障怠速", "故障怠速", "Fault idle")
+    Lbl_Alarm4.Text = LangText("警告", "警告", "Warning")
+    Lbl_Alarm5.Text = LangText("指示", "指示", "Indication")
+
+    For Each btn As Button In New Button() {Btn_11, Btn_21, Btn_31, Btn_41, Btn_51, Btn_61}
+      btn.Text = LangText("合", "合", "On")
+    Next
+    For Each btn As Button In New Button() {Btn_12, Btn_22, Btn_32, Btn_42, Btn_52, Btn_62}
+      btn.Text = LangText("分", "分", "Off")
+    Next
+  End Sub
 #End Region
 
 #Region "远程控制"
@@ -354,7 +444,9 @@ Partial Public Class Frm_GensState
   ''' buttons ending in 2 set it to 0. Both buttons of a row send the same RemoteControl code, from
   ''' 21 for row 1 to 26 for row 6, so the flag alone tells on from off.
   ''' </summary>
-  Private Sub Btn_11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Btn_11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles Btn_11.Click, Btn_12.Click, Btn_21.Click, Btn_22.Click, Btn_31.Click, Btn_32.Click, _
+    Btn_41.Click, Btn_42.Click, Btn_51.Click, Btn_52.Click, Btn_61.Click, Btn_62.Click
     Try
       Dim tempBtn As Button = CType(sender, Button)
       RemoteContorlFlag = 1

@@ -7,7 +7,7 @@ Partial Public Class Frm_GensState
     ''' Refreshes the whole monitor from RealTimeData, BitData and the config lists on every tick.
     ''' It redraws the five flashing fault lists in the current language.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim i, index As UInt16
         Dim k As Byte
         Dim VolumeRate As Integer
@@ -347,9 +347,9 @@ Partial Public Class Frm_GensState
             ' While the idle command bit is set, the state timer is hidden whatever the unit state
             ' is.
             If (BitDataN(BitData(JianKong39.机组状态324), JianKong40.怠速运行指令) = True) Then                  '怠速运行指令先于机组状态结构中的第9位指令
-                If (Language = _Language.zh_cn) Then
+                If (Language = _Language.Chinese) Then
                     LblV_111.Text = "怠速运行"
-                ElseIf (Language = _Language.zh_tw) Then
+                ElseIf (Language = _Language.ChineseTraditional) Then
                     LblV_111.Text = "怠速運行"
                 Else
                     LblV_111.Text = "Idle Runing"
@@ -357,9 +357,9 @@ Partial Public Class Frm_GensState
                 LblC_112.Visible = False
                 LblV_112.Visible = False
             Else
-                If (Language = _Language.zh_cn) Then
+                If (Language = _Language.Chinese) Then
                     LblV_111.Text = GensState_C(RealTimeData(Realtime.机组状态))
-                ElseIf (Language = _Language.zh_tw) Then
+                ElseIf (Language = _Language.ChineseTraditional) Then
                     LblV_111.Text = GensState_TW(RealTimeData(Realtime.机组状态))
                 Else
                     LblV_111.Text = GensState_E(RealTimeData(Realtime.机组状态))
@@ -385,17 +385,17 @@ Partial Public Class Frm_GensState
             ' A nonzero command state shows that state's text. Zero falls back to the start source
             ' text from a different register.
             If (RealTimeData(Realtime.远程启动指令状态) <> 0) Then
-                If (Language = _Language.zh_cn) Then
+                If (Language = _Language.Chinese) Then
                     LblV_113.Text = RemoteStartState_C(RealTimeData(Realtime.远程启动指令状态))
-                ElseIf (Language = _Language.zh_tw) Then
+                ElseIf (Language = _Language.ChineseTraditional) Then
                     LblV_113.Text = RemoteStartState_TW(RealTimeData(Realtime.远程启动指令状态))
                 Else
                     LblV_113.Text = RemoteStartState_E(RealTimeData(Realtime.远程启动指令状态))
                 End If
             Else
-                If (Language = _Language.zh_cn) Then
+                If (Language = _Language.Chinese) Then
                     LblV_113.Text = RemoteStartType_C(RealTimeData(Realtime.远程启动与外部信号))
-                ElseIf (Language = _Language.zh_tw) Then
+                ElseIf (Language = _Language.ChineseTraditional) Then
                     LblV_113.Text = RemoteStartType_TW(RealTimeData(Realtime.远程启动与外部信号))
                 Else
                     LblV_113.Text = RemoteStartType_E(RealTimeData(Realtime.远程启动与外部信号))
@@ -502,11 +502,11 @@ Partial Public Class Frm_GensState
             ' the rest of the tick. fault_ASH holds 176 texts, one per bit in 11 words of 16.
             Dim G_alaInfStr(20), G_faultInfStr(20), G_failTemStr(20), G_warnTemStr(20), G_evenTemStr(20), fault_ASH(175) As String
 
-            If (Language = _Language.zh_cn) Then
+            If (Language = _Language.Chinese) Then
                 For index = 0 To UBound(fault_ASH)
                     fault_ASH(index) = ParaSet_APC615.ShutDown_C(index)
                 Next index
-            ElseIf (Language = _Language.zh_tw) Then
+            ElseIf (Language = _Language.ChineseTraditional) Then
                 For index = 0 To UBound(fault_ASH)
                     fault_ASH(index) = ParaSet_APC615.ShutDown_TW(index)
                 Next index
@@ -566,11 +566,11 @@ Partial Public Class Frm_GensState
             ' the cool-down texts are loaded.
             ReDim fault_ASH(63)
 
-            If (Language = _Language.zh_cn) Then
+            If (Language = _Language.Chinese) Then
                 For index = 0 To UBound(fault_ASH)
                     fault_ASH(index) = ParaSet_APC615.CoolShutdown_C(index)
                 Next index
-            ElseIf (Language = _Language.zh_tw) Then
+            ElseIf (Language = _Language.ChineseTraditional) Then
                 For index = 0 To UBound(fault_ASH)
                     fault_ASH(index) = ParaSet_APC615.CoolShutdown_TW(index)
                 Next index
@@ -620,11 +620,11 @@ Partial Public Class Frm_GensState
 
             ReDim fault_ASH(63)
 
-            If (Language = _Language.zh_cn) Then
+            If (Language = _Language.Chinese) Then
                 For index = 0 To UBound(fault_ASH)
                     fault_ASH(index) = ParaSet_APC615.FaultIdle_C(index)
                 Next index
-            ElseIf (Language = _Language.zh_tw) Then
+            ElseIf (Language = _Language.ChineseTraditional) Then
                 For index = 0 To UBound(fault_ASH)
                     fault_ASH(index) = ParaSet_APC615.FaultIdle_TW(index)
                 Next index
@@ -673,11 +673,11 @@ Partial Public Class Frm_GensState
 
             ' Warnings again need 176 texts, for 11 words in BitData 20 to 30.
             ReDim fault_ASH(175)
-            If (Language = _Language.zh_cn) Then
+            If (Language = _Language.Chinese) Then
                 For index = 0 To UBound(fault_ASH)
                     fault_ASH(index) = ParaSet_APC615.Warn_C(index)
                 Next index
-            ElseIf (Language = _Language.zh_tw) Then
+            ElseIf (Language = _Language.ChineseTraditional) Then
                 For index = 0 To UBound(fault_ASH)
                     fault_ASH(index) = ParaSet_APC615.Warn_TW(index)
                 Next index
@@ -723,11 +723,11 @@ Partial Public Class Frm_GensState
 
             ReDim fault_ASH(63)
 
-            If (Language = _Language.zh_cn) Then
+            If (Language = _Language.Chinese) Then
                 For index = 0 To UBound(fault_ASH)
                     fault_ASH(index) = ParaSet_APC615.Indicate_C(index)
                 Next index
-            ElseIf (Language = _Language.zh_tw) Then
+            ElseIf (Language = _Language.ChineseTraditional) Then
                 For index = 0 To UBound(fault_ASH)
                     fault_ASH(index) = ParaSet_APC615.Indicate_TW(index)
                 Next index

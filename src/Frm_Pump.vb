@@ -115,7 +115,7 @@ Public Class Frm_Pump
                     If BigConfig_4300.ConfigList(5).ModValue = 1 Then
                         If Language = _Language.Chinese Then
                             LblC_25.Text = "进水压力"
-                        ElseIf Language = _Language.Taiwan Then
+                        ElseIf Language = _Language.ChineseTraditional Then
                             LblC_25.Text = "進水壓力"
                         Else
                             LblC_25.Text = "Inlet Pressure"
@@ -148,14 +148,14 @@ Public Class Frm_Pump
     ''' </summary>
     Private Sub ReadConfigSensor(ByVal SensorType As Mod_ComProtocol_APC615.Config_Sensor, ByVal CurveType As Mod_ComProtocol_APC615.Config_Sensor, ByVal SensorValue As Mod_Enum_615.JianKong, ByVal LblC As Label, ByVal LblV As Label)
 
-        If ContrMonitor.RWConfigList(9).ConfigList(CurveType).ModValue = 0 Or ContrMonitor.RWConfigList(9).ConfigList(SensorType).ModValue = 0 Then
+        If BigConfig_2000.ConfigList(CurveType).ModValue = 0 Or BigConfig_2000.ConfigList(SensorType).ModValue = 0 Then
             LblC.Enabled = False
             LblV.Enabled = False
             LblV.Text = "- - -"
         Else
             LblC.Enabled = True
             LblV.Enabled = True
-            Select Case ContrMonitor.RWConfigList(9).ConfigList(SensorType).ModValue
+            Select Case BigConfig_2000.ConfigList(SensorType).ModValue
                 Case 1                              '温度
                     If RealTimeData(SensorValue) = 32767 Then
                         LblV.Text = "++++°C,++++°F"
@@ -227,7 +227,7 @@ Public Class Frm_Pump
             LblC_28.Text = "可编程传感器5"
             LblC_29.Text = "可编程传感器6"
 
-        ElseIf Language = _Language.Taiwan Then
+        ElseIf Language = _Language.ChineseTraditional Then
             GroupBox1.Text = "高壓泵信息"
             LblC_18.Text = "揚   程"
             LblC_19.Text = "高壓泵流量"

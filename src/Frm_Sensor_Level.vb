@@ -155,7 +155,7 @@ Public Class Frm_Sensor_Level
 
     Private Sub Linguister()
         ' Any language other than C or TW falls back to English.
-        If APC.Common.Language = APC.Common._Language.C Then
+        If APC.Common.Language = APC.Common._Language.Chinese Then
             '组态燃油位传感器
             GroupBox1.Text = "燃油位传感器"
             Label1.Text = "曲线类型"
@@ -177,7 +177,7 @@ Public Class Frm_Sensor_Level
             EditConfig_8.CName = "阈值"
             EditConfig_9.CName = "延时值"
 
-        ElseIf APC.Common.Language = APC.Common._Language.TW Then
+        ElseIf APC.Common.Language = APC.Common._Language.ChineseTraditional Then
             '组态燃油位传感器
             GroupBox1.Text = "燃油位傳感器"
             Label1.Text = "曲綫類型"

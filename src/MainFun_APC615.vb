@@ -5,7 +5,7 @@ Imports APC.Common
 
 Module MainFun_APC615
     Dim APC615InPW As New InPW
-    Dim APC615Frm_Event As New Frm_Event
+    Public APC615Frm_Event As New Frm_Event
     ''' <summary>
     ''' Runs one step per timer tick. WorkNum is advanced before the Select, so setting it to N
     ''' makes step N+1 run next tick. Any failure sets it to 0, which leads to step 1 and a full
@@ -576,4 +576,42 @@ Module MainFun_APC615
         IFWriteContrPassword = False
         BigConfig_1600.ConfigList(3).IndataValue = BigConfig_1600.ConfigList(3).InitValue
     End Sub
+
+    ''' <summary>
+    ''' Creates the eight configuration blocks in ContrConfig and names them BigConfig_*.
+    ''' </summary>
+    Public Sub CreateConfigBlocks()
+        ContrConfig = New APC615Controller
+        ContrConfig.RWConfigList.Add(New APC615RWConfig(Addr_Config_1100, Config_1100.总数))
+        ContrConfig.RWConfigList.Add(New APC615RWConfig(Addr_Config_1200, Config_1200.总数))
+        ContrConfig.RWConfigList.Add(New APC615RWConfig(Addr_Config_1600, Config_1600.总数))
+        ContrConfig.RWConfigList.Add(New APC615RWConfig(Addr_Config_2000, Config_2000.总数))
+        ContrConfig.RWConfigList.Add(New APC615RWConfig(Addr_Config_2500, Config_2500.总数))
+        ContrConfig.RWConfigList.Add(New APC615RWConfig(Addr_Config_3000, Config_3000.总数))
+        ContrConfig.RWConfigList.Add(New APC615RWConfig(Addr_Config_4300, Config_4300.总数))
+        ContrConfig.RWConfigList.Add(New APC615RWConfig(Addr_Config_4800, Config_4800.总数))
+        BigConfig_1100 = ContrConfig.RWConfigList(0)
+        BigConfig_1200 = ContrConfig.RWConfigList(1)
+        BigConfig_1600 = ContrConfig.RWConfigList(2)
+        BigConfig_2000 = ContrConfig.RWConfigList(3)
+        BigConfig_2500 = ContrConfig.RWConfigList(4)
+        BigConfig_3000 = ContrConfig.RWConfigList(5)
+        BigConfig_4300 = ContrConfig.RWConfigList(6)
+        BigConfig_4800 = ContrConfig.RWConfigList(7)
+    End Sub
+
+    ''' <summary>
+    ''' Reads the controller's password and asks for it in APC615InPW. 0: the read failed or the
+    ''' password is wrong, 1: right (kept in ModPassword, so later calls do not ask again),
+    ''' 2: cancelled.
+    ''' </summary>
+    Public Function ReadModulePassword() As Byte
+        If ReadWriteData(ModAddr, 3, Addr_Config_1600 + Config_1600.口令设置, 1, 0) = False Then Return 0
+        If ModPassword = InData(0) Then Return 1
+        APC615InPW.TextBox1.Text = ""
+        If APC615InPW.ShowDialog() <> DialogResult.OK Then Return 2
+        If Val(APC615InPW.TextBox1.Text) <> InData(0) Then Return 0
+        ModPassword = InData(0)
+        Return 1
+    End Function
 End Module

@@ -68,6 +68,7 @@ Partial Module Mod_Enum_615
         停机出水压力
         发动机怠速
         总数
+        排气位开关 = 保留
     End Enum
 
 End Module

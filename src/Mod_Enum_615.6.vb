@@ -18,6 +18,7 @@ Partial Module Mod_Enum_615
         保留2
         保留3           '15
         总数
+        远程急停指令 = 紧急输入口状态
     End Enum
 
     '----Swich_Data
@@ -40,6 +41,7 @@ Partial Module Mod_Enum_615
         扩展输入口15状态
         扩展输入口16状态     '15
         总数
+        可编程开关量输出当前状态90 = 38
     End Enum
 
     ''' <summary>
@@ -65,6 +67,8 @@ Partial Module Mod_Enum_615
         保留3
         保留4           '15
         总数
+        蒸汽阻尼盒预加油阀状态 = 燃油继电器输出状态
+        启动排污阀状态 = 起动继电器输出状态
 
     End Enum
 
@@ -88,6 +92,7 @@ Partial Module Mod_Enum_615
         扩展输出口15状态
         扩展输出口16状态    '15
         总数
+        机组状态324 = 40
 
     End Enum
 

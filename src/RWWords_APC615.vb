@@ -2,7 +2,7 @@ Module RWWords_APC615
     ''' <summary>
     ''' This instance is created by the module itself, and the Button2 changes below act on it.
     ''' </summary>
-    Dim APC615Frm_Translate As New APC615.Frm_Translate
+    Public APC615Frm_Translate As New APC615.Frm_Translate
     Sub Get_Config_string()
 
         ' Each label takes ten registers from the given offset. Get_Monitor_string and
@@ -384,9 +384,9 @@ Module RWWords_APC615
                 SendData(6) = Ldata / 2
                 If ZK.WritingZK Then
                     If ZK.WritingLang Then
-                        APC.Common.ProgressBar.Value = 30
+                        Define_APC615.ProgressBar.Value = 30
                     Else
-                        APC.Common.ProgressBar.Value = 45
+                        Define_APC615.ProgressBar.Value = 45
                     End If
                 End If
                 If Ldata = 0 Then
@@ -483,13 +483,13 @@ L1:
                 If Not ReadWriteZiKu(0, 9, 134471680 + 2048 * widthNum, 0) Then WorkNum = 0 : Exit Sub   'up extra cache data to eeprom
                 If Not ReadWriteZiKu(0, 9, 134471680 + 2048 * widthNum, 1) Then WorkNum = 0 : Exit Sub
             Next
-            APC.Common.ProgressBar.Value = 5
+            Define_APC615.ProgressBar.Value = 5
             If Not ReadWriteZiKu(0, 9, 134473728, 0) Then WorkNum = 0 : Exit Sub   'up extra cache data to eeprom
             If Not ReadWriteZiKu(0, 9, 134473728, 1) Then WorkNum = 0 : Exit Sub
             If ZK.WritingLang Then
-                APC.Common.ProgressBar.Value = 10
+                Define_APC615.ProgressBar.Value = 10
             Else
-                APC.Common.ProgressBar.Value = 15
+                Define_APC615.ProgressBar.Value = 15
             End If
         ElseIf ZK.WriteOther Then
             If Not ReadWriteZiKu(0, 9, 134473728, 0) Then WorkNum = 0 : Exit Sub   'up extra cache data to eeprom
@@ -517,9 +517,9 @@ L1:
             ' In language mode progress stays at or below 50 through WriteUcode, leaving 50 to 100
             ' for WriteFlashString.
             If ZK.WritingLang Then
-                APC.Common.ProgressBar.Value = 15
+                Define_APC615.ProgressBar.Value = 15
             Else
-                APC.Common.ProgressBar.Value = 30
+                Define_APC615.ProgressBar.Value = 30
             End If
             ' While True, ReadWriteZiKu sets the progress bar on each frame.
             ZK.WritingZK = True
@@ -530,9 +530,9 @@ L1:
             ZK.WritingZK = False
             If Not ReadWriteZiKu(0, 9, 134471680, 2) Then WorkNum = 0 : Exit Sub
             If ZK.WritingLang Then
-                APC.Common.ProgressBar.Value = 42
+                Define_APC615.ProgressBar.Value = 42
             Else
-                APC.Common.ProgressBar.Value = 70
+                Define_APC615.ProgressBar.Value = 70
             End If
         ElseIf ZK.WriteOther Then
             ' In this branch ZK.ByteNum is sent as the caller left it.
@@ -561,9 +561,9 @@ L1:
             ZiKuIndex = 2
         End If
         If ZK.WritingLang Then
-            APC.Common.ProgressBar.Value = 44
+            Define_APC615.ProgressBar.Value = 44
         Else
-            APC.Common.ProgressBar.Value = 80
+            Define_APC615.ProgressBar.Value = 80
         End If
         If Not ReadWriteZiKu(0, 10, 20000 + ZiKuIndex, Len(ZK.ByteNum), ZK.ByteNum) Then
             MsgBox(Info(ParaSet_APC615.info_Text.写入数据失败))
@@ -571,9 +571,9 @@ L1:
             Exit Sub
         End If
         If ZK.WritingLang Then
-            APC.Common.ProgressBar.Value = 46
+            Define_APC615.ProgressBar.Value = 46
         Else
-            APC.Common.ProgressBar.Value = 85
+            Define_APC615.ProgressBar.Value = 85
         End If
         If ZK.WStrWordUcodeFlag Then
             ZK.ByteNum = ZK.StrWordUcode + ZK.OtherStrWordUcode + ZK.LabelStrWordUcode
@@ -593,9 +593,9 @@ L1:
             End If
         End If
         If ZK.WritingLang Then
-            APC.Common.ProgressBar.Value = 50
+            Define_APC615.ProgressBar.Value = 50
         Else
-            APC.Common.ProgressBar.Value = 90
+            Define_APC615.ProgressBar.Value = 90
         End If
         ZK.WStrWordUcodeFlag = False
         APC.Common.ComCmd.ReadUcode = True
@@ -621,7 +621,7 @@ L1:
                     APC615Frm_Translate.Button2.Enabled = True
                     Exit Sub      '将第一类的字库数据写入FALSH
                 End If
-                APC.Common.ProgressBar.Value = 50 + CInt((5 * i) / n1)
+                Define_APC615.ProgressBar.Value = 50 + CInt((5 * i) / n1)
             Next
         Else
             For i = 0 To n1 - 1
@@ -635,7 +635,7 @@ L1:
                     APC615Frm_Translate.Button2.Enabled = True
                     Exit Sub      '将第一类的字库数据写入FALSH
                 End If
-                APC.Common.ProgressBar.Value = 50 + CInt((5 * i) / n1)
+                Define_APC615.ProgressBar.Value = 50 + CInt((5 * i) / n1)
             Next
             If Not ReadWriteZiKu(0, 9, 134447104 + n1 * 2048, 0) Then
                 WorkNum = 0
@@ -667,7 +667,7 @@ L1:
                     WorkNum = 0
                     Exit Sub      '将第一类的字库数据写入FALSH
                 End If
-                APC.Common.ProgressBar.Value = 57 + CInt((40 * i) / n1)
+                Define_APC615.ProgressBar.Value = 57 + CInt((40 * i) / n1)
             Next
             If Not ReadWriteZiKu(0, 10, 134447104 + n1 * 2048, Len(ZK.ByteNum) Mod 4096, ZK.ByteNum.Substring(n1 * 4096, Len(ZK.ByteNum) - n1 * 4096)) Then      '将第一类的字库数据写入FALSH
                 MsgBox(Info(ParaSet_APC615.info_Text.写入数据失败))
@@ -678,7 +678,7 @@ L1:
         End If
 
         If ZK.WritingLang Then
-            APC.Common.ProgressBar.Value = 100
+            Define_APC615.ProgressBar.Value = 100
             MsgBox(Info(ParaSet_APC615.info_Text.模块配置写入完成))
             ZK.WritingLang = False
             APC615Frm_Translate.Button2.Enabled = True
