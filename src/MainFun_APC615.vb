@@ -608,6 +608,9 @@ Module MainFun_APC615
     Public Function ReadModulePassword() As Byte
         If ReadWriteData(ModAddr, 3, Addr_Config_1600 + Config_1600.口令设置, 1, 0) = False Then Return 0
         If ModPassword = InData(0) Then Return 1
+        ' Mono re-enables the shown page when the dialog closes; with ReadWriteFlag False the page
+        ' keeps its edits instead of reloading the values it had before.
+        ReadWriteFlag = False
         APC615InPW.TextBox1.Text = ""
         If APC615InPW.ShowDialog() <> DialogResult.OK Then Return 2
         If Val(APC615InPW.TextBox1.Text) <> InData(0) Then Return 0
