@@ -65,7 +65,10 @@ Module Program
                 If F(0).ToLower() = "event" Then
                     AddEvent(Num(F(1)), Num(F(2)), Num(F(3)), Num(F(4)), Num(F(5)), Num(F(6)), Num(F(7)), Num(F(8)))
                 Else
-                    Regs(Num(F(0))) = Num(F(1)) And &HFFFF
+                    ' "register v1 v2 ..." sets consecutive registers.
+                    For I As Integer = 1 To F.Length - 1
+                        Regs(Num(F(0)) + I - 1) = Num(F(I)) And &HFFFF
+                    Next
                 End If
             Catch ex As Exception
                 Console.Error.WriteLine(FileName & " line " & LineNo & " skipped: " & RawLine)
