@@ -48,7 +48,7 @@ Namespace UserControl
             LblRange.TextAlign = ContentAlignment.MiddleLeft
             LblRange.Size = New Size(110, 22)
             LblView.AutoSize = True
-            Me.Controls.AddRange(New Control() {LblName, Num, LblRange, Track, LblView})
+            Me.Controls.AddRange(New Control() {Num, LblName, LblRange, Track, LblView}) '数值框在标签之上
             Me.Size = New Size(712, 29)
             ApplyLayout()
             ApplyDisplay()

@@ -1346,7 +1346,7 @@ Partial Public Class Frm_GensState
         '
         Me.Btn_11.Location = New System.Drawing.Point(238, 20)
         Me.Btn_11.Name = "Btn_11"
-        Me.Btn_11.Size = New System.Drawing.Size(42, 22)
+        Me.Btn_11.Size = New System.Drawing.Size(42, 24)
         Me.Btn_11.TabIndex = 101
         Me.Btn_11.Text = "Btn_11"
         Me.Btn_11.UseVisualStyleBackColor = True
@@ -1356,7 +1356,7 @@ Partial Public Class Frm_GensState
         '
         Me.Btn_12.Location = New System.Drawing.Point(284, 20)
         Me.Btn_12.Name = "Btn_12"
-        Me.Btn_12.Size = New System.Drawing.Size(42, 22)
+        Me.Btn_12.Size = New System.Drawing.Size(42, 24)
         Me.Btn_12.TabIndex = 102
         Me.Btn_12.Text = "Btn_12"
         Me.Btn_12.UseVisualStyleBackColor = True
@@ -1385,7 +1385,7 @@ Partial Public Class Frm_GensState
         '
         Me.Btn_21.Location = New System.Drawing.Point(238, 42)
         Me.Btn_21.Name = "Btn_21"
-        Me.Btn_21.Size = New System.Drawing.Size(42, 22)
+        Me.Btn_21.Size = New System.Drawing.Size(42, 24)
         Me.Btn_21.TabIndex = 105
         Me.Btn_21.Text = "Btn_21"
         Me.Btn_21.UseVisualStyleBackColor = True
@@ -1395,7 +1395,7 @@ Partial Public Class Frm_GensState
         '
         Me.Btn_22.Location = New System.Drawing.Point(284, 42)
         Me.Btn_22.Name = "Btn_22"
-        Me.Btn_22.Size = New System.Drawing.Size(42, 22)
+        Me.Btn_22.Size = New System.Drawing.Size(42, 24)
         Me.Btn_22.TabIndex = 106
         Me.Btn_22.Text = "Btn_22"
         Me.Btn_22.UseVisualStyleBackColor = True
@@ -1424,7 +1424,7 @@ Partial Public Class Frm_GensState
         '
         Me.Btn_31.Location = New System.Drawing.Point(238, 64)
         Me.Btn_31.Name = "Btn_31"
-        Me.Btn_31.Size = New System.Drawing.Size(42, 22)
+        Me.Btn_31.Size = New System.Drawing.Size(42, 24)
         Me.Btn_31.TabIndex = 109
         Me.Btn_31.Text = "Btn_31"
         Me.Btn_31.UseVisualStyleBackColor = True
@@ -1434,7 +1434,7 @@ Partial Public Class Frm_GensState
         '
         Me.Btn_32.Location = New System.Drawing.Point(284, 64)
         Me.Btn_32.Name = "Btn_32"
-        Me.Btn_32.Size = New System.Drawing.Size(42, 22)
+        Me.Btn_32.Size = New System.Drawing.Size(42, 24)
         Me.Btn_32.TabIndex = 110
         Me.Btn_32.Text = "Btn_32"
         Me.Btn_32.UseVisualStyleBackColor = True
@@ -1463,7 +1463,7 @@ Partial Public Class Frm_GensState
         '
         Me.Btn_41.Location = New System.Drawing.Point(238, 86)
         Me.Btn_41.Name = "Btn_41"
-        Me.Btn_41.Size = New System.Drawing.Size(42, 22)
+        Me.Btn_41.Size = New System.Drawing.Size(42, 24)
         Me.Btn_41.TabIndex = 113
         Me.Btn_41.Text = "Btn_41"
         Me.Btn_41.UseVisualStyleBackColor = True
@@ -1473,7 +1473,7 @@ Partial Public Class Frm_GensState
         '
         Me.Btn_42.Location = New System.Drawing.Point(284, 86)
         Me.Btn_42.Name = "Btn_42"
-        Me.Btn_42.Size = New System.Drawing.Size(42, 22)
+        Me.Btn_42.Size = New System.Drawing.Size(42, 24)
         Me.Btn_42.TabIndex = 114
         Me.Btn_42.Text = "Btn_42"
         Me.Btn_42.UseVisualStyleBackColor = True
@@ -1502,7 +1502,7 @@ Partial Public Class Frm_GensState
         '
         Me.Btn_51.Location = New System.Drawing.Point(238, 108)
         Me.Btn_51.Name = "Btn_51"
-        Me.Btn_51.Size = New System.Drawing.Size(42, 22)
+        Me.Btn_51.Size = New System.Drawing.Size(42, 24)
         Me.Btn_51.TabIndex = 117
         Me.Btn_51.Text = "Btn_51"
         Me.Btn_51.UseVisualStyleBackColor = True
@@ -1512,7 +1512,7 @@ Partial Public Class Frm_GensState
         '
         Me.Btn_52.Location = New System.Drawing.Point(284, 108)
         Me.Btn_52.Name = "Btn_52"
-        Me.Btn_52.Size = New System.Drawing.Size(42, 22)
+        Me.Btn_52.Size = New System.Drawing.Size(42, 24)
         Me.Btn_52.TabIndex = 118
         Me.Btn_52.Text = "Btn_52"
         Me.Btn_52.UseVisualStyleBackColor = True
@@ -1541,7 +1541,7 @@ Partial Public Class Frm_GensState
         '
         Me.Btn_61.Location = New System.Drawing.Point(238, 130)
         Me.Btn_61.Name = "Btn_61"
-        Me.Btn_61.Size = New System.Drawing.Size(42, 22)
+        Me.Btn_61.Size = New System.Drawing.Size(42, 24)
         Me.Btn_61.TabIndex = 121
         Me.Btn_61.Text = "Btn_61"
         Me.Btn_61.UseVisualStyleBackColor = True
@@ -1551,7 +1551,7 @@ Partial Public Class Frm_GensState
         '
         Me.Btn_62.Location = New System.Drawing.Point(284, 130)
         Me.Btn_62.Name = "Btn_62"
-        Me.Btn_62.Size = New System.Drawing.Size(42, 22)
+        Me.Btn_62.Size = New System.Drawing.Size(42, 24)
         Me.Btn_62.TabIndex = 122
         Me.Btn_62.Text = "Btn_62"
         Me.Btn_62.UseVisualStyleBackColor = True

@@ -78,6 +78,7 @@ Public Class Frm_Main
     ''' </summary>
     Private Sub ShowPage(ByVal Page As Form)
         fr.Close()
+        fr.Dispose()
         fr = Page
         fr.TopLevel = False
         fr.FormBorderStyle = FormBorderStyle.None
