@@ -41,12 +41,12 @@ Friend Module Controller
         Connect(Port)
     End Sub
 
-    ''' <summary>Opens the program's link to 127.0.0.1:Port and resets the program's global state.</summary>
+    ''' <summary>Opens the program's link to the Host setting at Port and resets the program's global state.</summary>
     Public Sub Connect(ByVal Port As Integer)
         If COM IsNot Nothing Then
             Try : COM.Close() : Catch : End Try
         End If
-        COM = New ComLink(ComType.TCP_IP, "", 0, "127.0.0.1", Port)
+        COM = New ComLink(ComType.TCP_IP, "", 0, Global.APC615.My.MySettings.Default.Host, Port)
         Reset()
     End Sub
 
