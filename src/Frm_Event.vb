@@ -5,7 +5,7 @@ Imports APC.Common
 ''' re-enables Button1; the records are then listed. Button2 asks step 9 to clear it.
 ''' </summary>
 Public Class Frm_Event
-    Inherits Form
+    Inherits KeptForm
 
     Friend WithEvents Button1 As New Button
     Friend WithEvents Button2 As New Button
@@ -30,7 +30,7 @@ Public Class Frm_Event
         SetCaptions()
     End Sub
 
-    Private Sub SetCaptions()
+    Protected Overrides Sub SetCaptions()
         Dim Cols() As String
         If Language = _Language.Chinese Then
             Text = "事件记录"
@@ -70,22 +70,6 @@ Public Class Frm_Event
             Next
         End If
         ListView1.EndUpdate()
-    End Sub
-
-    Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
-        If Visible Then SetCaptions()
-        MyBase.OnVisibleChanged(e)
-    End Sub
-
-    ''' <summary>
-    ''' The instance is kept by MainFun_APC615, so closing only hides it.
-    ''' </summary>
-    Protected Overrides Sub OnFormClosing(ByVal e As FormClosingEventArgs)
-        If e.CloseReason = CloseReason.UserClosing Then
-            e.Cancel = True
-            Hide()
-        End If
-        MyBase.OnFormClosing(e)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click

@@ -5,7 +5,7 @@ Imports APC.Common
 ''' 14 of MainWork_APC615 do the writing; WriteFlashString re-enables Button2 when done.
 ''' </summary>
 Public Class Frm_Translate
-    Inherits Form
+    Inherits KeptForm
 
     Friend WithEvents Button2 As New Button
     Friend WithEvents Label1 As New Label
@@ -22,7 +22,7 @@ Public Class Frm_Translate
         SetCaptions()
     End Sub
 
-    Private Sub SetCaptions()
+    Protected Overrides Sub SetCaptions()
         If Language = _Language.Chinese Then
             Text = "语言"
             Button2.Text = "写入语言文件…"
@@ -34,22 +34,6 @@ Public Class Frm_Translate
             Button2.Text = "Write language file…"
         End If
         Label1.Text = ZK.LanguagePath
-    End Sub
-
-    Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
-        If Visible Then SetCaptions()
-        MyBase.OnVisibleChanged(e)
-    End Sub
-
-    ''' <summary>
-    ''' The instance is kept by RWWords_APC615, so closing only hides it.
-    ''' </summary>
-    Protected Overrides Sub OnFormClosing(ByVal e As FormClosingEventArgs)
-        If e.CloseReason = CloseReason.UserClosing Then
-            e.Cancel = True
-            Hide()
-        End If
-        MyBase.OnFormClosing(e)
     End Sub
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
