@@ -31,23 +31,10 @@ Public Class Frm_Event
     End Sub
 
     Protected Overrides Sub SetCaptions()
-        Dim Cols() As String
-        If Language = _Language.Chinese Then
-            Text = "事件记录"
-            Button1.Text = "读取"
-            Button2.Text = "清除"
-            Cols = New String() {"序号", "类型", "项目", "日期", "时间"}
-        ElseIf Language = _Language.ChineseTraditional Then
-            Text = "事件記錄"
-            Button1.Text = "讀取"
-            Button2.Text = "清除"
-            Cols = New String() {"序號", "類型", "項目", "日期", "時間"}
-        Else
-            Text = "Event Log"
-            Button1.Text = "Read"
-            Button2.Text = "Clear"
-            Cols = New String() {"No.", "Type", "Item", "Date", "Time"}
-        End If
+        Text = LangText("事件记录", "事件記錄", "Event Log")
+        Button1.Text = LangText("读取", "讀取", "Read")
+        Button2.Text = LangText("清除", "清除", "Clear")
+        Dim Cols() As String = LangText({"序号", "类型", "项目", "日期", "时间"}, {"序號", "類型", "項目", "日期", "時間"}, {"No.", "Type", "Item", "Date", "Time"})
         For i As Integer = 0 To 4
             ListView1.Columns(i).Text = Cols(i)
         Next

@@ -40,16 +40,8 @@ Public Class Frm_Factory
     End Sub
 
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
-        If Language = _Language.Chinese Then
-            Text = "出厂数据"
-            Button1.Text = "写入"
-        ElseIf Language = _Language.ChineseTraditional Then
-            Text = "出廠數據"
-            Button1.Text = "寫入"
-        Else
-            Text = "Factory Data"
-            Button1.Text = "Write"
-        End If
+        Text = LangText("出厂数据", "出廠數據", "Factory Data")
+        Button1.Text = LangText("写入", "寫入", "Write")
         RequestFill()
         ComCmd.ReadJZData = True
         Timer1.Enabled = True

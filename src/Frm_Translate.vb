@@ -23,16 +23,8 @@ Public Class Frm_Translate
     End Sub
 
     Protected Overrides Sub SetCaptions()
-        If Language = _Language.Chinese Then
-            Text = "语言"
-            Button2.Text = "写入语言文件…"
-        ElseIf Language = _Language.ChineseTraditional Then
-            Text = "語言"
-            Button2.Text = "寫入語言檔案…"
-        Else
-            Text = "Language"
-            Button2.Text = "Write language file…"
-        End If
+        Text = LangText("语言", "語言", "Language")
+        Button2.Text = LangText("写入语言文件…", "寫入語言檔案…", "Write language file…")
         Label1.Text = ZK.LanguagePath
     End Sub
 

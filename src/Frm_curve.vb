@@ -57,22 +57,10 @@ Public Class Frm_curve
     End Function
 
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
-        If Language = _Language.Chinese Then
-            LabelX.Text = "电阻(Ω)"
-            LabelY.Text = "液位(%)"
-            Button1.Text = "确定"
-            Button2.Text = "取消"
-        ElseIf Language = _Language.ChineseTraditional Then
-            LabelX.Text = "電阻(Ω)"
-            LabelY.Text = "液位(%)"
-            Button1.Text = "確定"
-            Button2.Text = "取消"
-        Else
-            LabelX.Text = "Resistance (Ω)"
-            LabelY.Text = "Level (%)"
-            Button1.Text = "OK"
-            Button2.Text = "Cancel"
-        End If
+        LabelX.Text = LangText("电阻(Ω)", "電阻(Ω)", "Resistance (Ω)")
+        LabelY.Text = LangText("液位(%)", "液位(%)", "Level (%)")
+        Button1.Text = LangText("确定", "確定", "OK")
+        Button2.Text = LangText("取消", "取消", "Cancel")
         Text = Curve_Caption & " - " & If(Curve_CommBox Is Nothing, "", Curve_CommBox.Text)
         LoadPoints()
         MyBase.OnLoad(e)
