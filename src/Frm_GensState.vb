@@ -498,8 +498,8 @@ Partial Public Class Frm_GensState
             LblV_101.Text = "20" & Format(RealTimeData(Realtime.主板日历年), "00") & "-" & Format(RealTimeData(Realtime.主板日历月), "00") & "-" & Format(RealTimeData(Realtime.主板日历日), "00")
             LblV_102.Text = Format(RealTimeData(Realtime.主板日历时), "00") & ":" & Format(RealTimeData(Realtime.主板日历分), "00") & ":" & Format(RealTimeData(Realtime.主板日历秒), "00")
             ' Each active list holds at most 21 entries (indexes 0 to 20), and the counters are
-            ' Byte. A 22nd set bit in one category throws out of range, and the catch then skips
-            ' the rest of the tick. fault_ASH holds 176 texts, one per bit in 11 words of 16.
+            ' Byte. A 22nd set bit in one category throws out of range, and the catch then shows
+            ' the error and skips the rest of the tick. fault_ASH holds 176 texts, one per bit in 11 words of 16.
             Dim G_alaInfStr(20), G_faultInfStr(20), G_failTemStr(20), G_warnTemStr(20), G_evenTemStr(20), fault_ASH(175) As String
 
             If (Language = _Language.Chinese) Then
@@ -541,10 +541,10 @@ Partial Public Class Frm_GensState
                     Lbl_Alarm1.ForeColor = Color.White
                 End If
 
-                ' Only slots 0 to 19 are compared with the previous tick's list. The ListBox is
-                ' rebuilt only when one differs, so an unchanged list is not cleared every tick
-                ' and keeps its selection. A change that touches only slot 20 is not seen.
-                For i = 0 To 19
+                ' All 21 slots are compared with the previous tick's list. The ListBox is rebuilt
+                ' only when one differs, so an unchanged list is not cleared every tick and keeps
+                ' its selection.
+                For i = 0 To 20
                     If (Alarms1Str(i) <> G_alaInfStr(i)) Then
                         ListBox1.Items.Clear()
                         ' Because the arrays are declared inside this method, every tick makes new
@@ -603,7 +603,7 @@ Partial Public Class Frm_GensState
                     Lbl_Alarm2.ForeColor = Color.White
                 End If
 
-                For i = 0 To 19
+                For i = 0 To 20
                     If (Alarms2Str(i) <> G_faultInfStr(i)) Then
                         ListBox2.Items.Clear()
                         Alarms2Str = G_faultInfStr
@@ -656,7 +656,7 @@ Partial Public Class Frm_GensState
                     Lbl_Alarm3.ForeColor = Color.White
                 End If
 
-                For i = 0 To 19
+                For i = 0 To 20
                     If (Alarms3Str(i) <> G_failTemStr(i)) Then
                         ListBox3.Items.Clear()
                         Alarms3Str = G_failTemStr
@@ -706,7 +706,7 @@ Partial Public Class Frm_GensState
                     Lbl_Alarm4.BackColor = Color.Yellow
                 End If
 
-                For i = 0 To 19
+                For i = 0 To 20
                     If (Alarms4Str(i) <> G_warnTemStr(i)) Then
                         ListBox4.Items.Clear()
                         Alarms4Str = G_warnTemStr
@@ -757,7 +757,7 @@ Partial Public Class Frm_GensState
                     Lbl_Alarm5.BackColor = Color.LimeGreen
                     Lbl_Alarm5.ForeColor = Color.White
                 End If
-                For i = 0 To 19
+                For i = 0 To 20
                     If (Alarms5Str(i) <> G_evenTemStr(i)) Then
                         ListBox5.Items.Clear()
                         Alarms5Str = G_evenTemStr
@@ -773,6 +773,7 @@ Partial Public Class Frm_GensState
             End If
 
         Catch ex As Exception   '其他不可预知的异常
+            MsgBox(ex.ToString)
         Finally
             ' This runs on every exit path from the Try, including the Exit Sub on communication
             ' error.

@@ -28,6 +28,7 @@ Public Class Frm_Pump
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim PressUnit As UInt16
         Timer1.Enabled = False
+        PressUnit = BigConfig_2000.ConfigList(Config_2000.压力显示单位).ModValue      '压力显示单位
         ComCmd.RModeConfig = True
         Try
             Panel1.Visible = True
@@ -36,6 +37,7 @@ Public Class Frm_Pump
                 Panel2.Visible = False
                 GroupBox1.Height = 110
             Else
+                Panel2.Visible = True
                 GroupBox1.Height = 140
             End If
 
@@ -71,30 +73,30 @@ Public Class Frm_Pump
                 If BigConfig_2000.ConfigList(146).ModValue = 0 Then   '出水压力
                     LblC_23.Enabled = False
                     LblV_23.Enabled = False
-                    If PressUnit = 1 Then
+                    If PressUnit = 3 Then
                         LblV_23.Text = "++++MPa,++++Bar,++++Psi"
                     Else
                         LblV_23.Text = "++++kPa,++++Bar,++++Psi"
                     End If
                 Else
                     If RealTimeData(130) = 32767 Then
-                        If PressUnit = 1 Then
+                        If PressUnit = 3 Then
                             LblV_23.Text = "++++MPa,++++Bar,++++Psi"
                         Else
                             LblV_23.Text = "++++kPa,++++Bar,++++Psi"
                         End If
 
                     ElseIf RealTimeData(130) = 32766 Then
-                        If PressUnit = 1 Then
+                        If PressUnit = 3 Then
                             LblV_23.Text = "####MPa,####Bar,####Psi"
                         Else
                             LblV_23.Text = "####kPa,####Bar,####Psi"
                         End If
 
                     Else
-                        ' With unit 1 the raw value is in 0.1 MPa. For example, 15 gives 1.5MPa,
+                        ' With unit 3 the raw value is in 0.1 MPa. For example, 15 gives 1.5MPa,
                         ' 15.0Bar and 1500 × 0.145 = 217.5Psi.
-                        If PressUnit = 1 Then
+                        If PressUnit = 3 Then
                             LblV_23.Text = Format(RealTimeData(130) / 10, "0.0") _
                                 & "MPa," & Format((RealTimeData(130) * 1000 / 10) / 100, "0.0#") _
                                 & "Bar," & Format((RealTimeData(130) * 1000 / 10) * 0.145, "0.0#") & "Psi"

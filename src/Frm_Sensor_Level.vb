@@ -39,12 +39,11 @@ Public Class Frm_Sensor_Level
     Private Sub ReadValue()
         Dim ex As Exception
         Try
-            ' Setting SelectedIndex to a stored value outside the item list throws. Every read
-            ' shares one Try, so one bad value skips all the lines below it and only the message
-            ' box is shown.
-            ComboBox1.SelectedIndex = Define_APC615.BigConfig_2000.ConfigList(53).IndataValue
-            ComboBox2.SelectedIndex = Define_APC615.BigConfig_2000.ConfigList(54).IndataValue
-            ComboBox3.SelectedIndex = Define_APC615.BigConfig_2000.ConfigList(55).IndataValue
+            ' A stored value outside a combo box's item list selects nothing, and WriteValue then
+            ' keeps that stored value, so the lines below still load.
+            ComboBox1.SelectedIndex = If(Define_APC615.BigConfig_2000.ConfigList(53).IndataValue < ComboBox1.Items.Count, Define_APC615.BigConfig_2000.ConfigList(53).IndataValue, -1)
+            ComboBox2.SelectedIndex = If(Define_APC615.BigConfig_2000.ConfigList(54).IndataValue < ComboBox2.Items.Count, Define_APC615.BigConfig_2000.ConfigList(54).IndataValue, -1)
+            ComboBox3.SelectedIndex = If(Define_APC615.BigConfig_2000.ConfigList(55).IndataValue < ComboBox3.Items.Count, Define_APC615.BigConfig_2000.ConfigList(55).IndataValue, -1)
             EditConfig_7.CValue = Define_APC615.BigConfig_2000.ConfigList(96).IndataValue
 
             CheckBox3.Checked = (Define_APC615.BigConfig_2000.ConfigList(59).IndataValue <> 0)
@@ -67,9 +66,9 @@ Public Class Frm_Sensor_Level
     Private Sub WriteValue()
         ' There is no Try here, so an error while closing or re-enabling is not caught in this
         ' method.
-        Define_APC615.BigConfig_2000.ConfigList(53).IndataValue = ComboBox1.SelectedIndex
-        Define_APC615.BigConfig_2000.ConfigList(54).IndataValue = ComboBox2.SelectedIndex
-        Define_APC615.BigConfig_2000.ConfigList(55).IndataValue = ComboBox3.SelectedIndex
+        If ComboBox1.SelectedIndex >= 0 Then Define_APC615.BigConfig_2000.ConfigList(53).IndataValue = ComboBox1.SelectedIndex
+        If ComboBox2.SelectedIndex >= 0 Then Define_APC615.BigConfig_2000.ConfigList(54).IndataValue = ComboBox2.SelectedIndex
+        If ComboBox3.SelectedIndex >= 0 Then Define_APC615.BigConfig_2000.ConfigList(55).IndataValue = ComboBox3.SelectedIndex
         Define_APC615.BigConfig_2000.ConfigList(96).IndataValue = EditConfig_7.CValue
 
         ' Flags are stored as 1 or 0. ReadValue treats any nonzero value as checked.
@@ -113,6 +112,7 @@ Public Class Frm_Sensor_Level
         Curve_CommBox = ComboBox1
         Curve_Window.ShowDialog()
         Curve_Window.Close()
+        Curve_Window.Dispose()
     End Sub
     Private Sub EditConfig_7_CValueChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditConfig_7.CValueChange
         Dim Capacity As Double

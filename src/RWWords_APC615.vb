@@ -270,9 +270,9 @@ Module RWWords_APC615
                 End If
                 If Not (Ycount = inVal) Then
                     ' The tenth register is the last one. A lead byte in its high half would lose
-                    ' its trailing byte, so a space replaces it.
+                    ' its trailing byte (still held in dat3), so a space replaces it.
                     If ValNo = 9 Then
-                        If Ycount >= 250 Then Ycount = 32
+                        If Ycount >= 250 And dat3 <> inVal Then Ycount = 32
                     End If
                     ' The high byte holds the later character and the low byte the earlier one,
                     ' matching the swap in string_Conversion_B.
@@ -289,12 +289,12 @@ Module RWWords_APC615
                 End If
             Next
             ' Pads the unused part of the 20-byte field with 0x20. A byte still held in dat1
-            ' becomes the low half of the next register.
+            ' becomes the low half of the next register, which each even byte position completes.
             If dat1 = inVal Then dat1 = &H20
             Ycount = &H20
             dat3 = &H20
             For padNum = valNum + inNum To 20
-                If (padNum + inNum - 1) Mod 2 = 1 Then
+                If padNum Mod 2 = 0 Then
                     RWcon.ConfigList(N + ValNo).IndataValue = (Ycount << 8) + dat1
                     ValNo = ValNo + 1
                     dat1 = &H20

@@ -104,6 +104,25 @@ Public Class PageTests
     End Sub
 
     <Fact>
+    Public Sub SensorLevelKeepsAChoiceOutsideItsList()
+        Dim C = BigConfig_2000.ConfigList
+        C(54).IndataValue = 1
+        Using F As New Frm_Sensor_Level
+            F.Show()
+            ' A configuration read that brings a choice outside the list reloads the page.
+            C(54).IndataValue = 7 : C(96).IndataValue = 500 : C(66).IndataValue = 1
+            ReadWriteFlag = True
+            F.Enabled = False
+            Assert.Empty(WithDialogs(Sub() F.Enabled = True))
+            Assert.Equal(-1, F.ComboBox2.SelectedIndex)
+            Assert.Equal(500L, F.EditConfig_7.CValue)
+            Assert.True(F.CheckBox1.Checked)
+            F.Close()
+        End Using
+        Assert.Equal({7US, 500US, 1US}, {C(54).IndataValue, C(96).IndataValue, C(66).IndataValue})
+    End Sub
+
+    <Fact>
     Public Sub MarkersShowAsPlusAndHash()
         RealTimeData(Realtime.转速) = 32767
         RealTimeData(Realtime.供电电压U) = 32766
@@ -159,9 +178,13 @@ Public Class PageTests
             F.Close()
         End Using
         C(146).ModValue = 1
-        RealTimeData(130) = 250
+        RealTimeData(130) = 15
         Using F As New Frm_Pump
             F.Show()
+            Tick(F)
+            Assert.Equal("1.5MPa,15.0Bar,217.5Psi", F.LblV_23.Text)
+            C(Config_2000.压力显示单位).ModValue = 0
+            RealTimeData(130) = 250
             Tick(F)
             Assert.Equal("250kPa,2.5Bar,36.25Psi", F.LblV_23.Text)
             F.Close()

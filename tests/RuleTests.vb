@@ -17,6 +17,7 @@ Public Class RuleTests
     <Theory>
     <InlineData("Pump 1")>
     <InlineData("Oil 油位 2")>
+    <InlineData("油A")>
     Public Sub LabelSurvivesConversionAAndB(ByVal Label As String)
         WriteZiKu(Label, True)
         string_Conversion_A(Label, BigConfig_2000, 34)
@@ -24,7 +25,7 @@ Public Class RuleTests
             BigConfig_2000.ConfigList(I).ModValue = BigConfig_2000.ConfigList(I).IndataValue
         Next
         Assert.Equal(Label, string_Conversion_B(BigConfig_2000, 34))
-        Assert.Equal(If(Label.Contains("油"), "油位", ""), ZK.LabelStrWord)
+        Assert.Equal(String.Concat(Label.Where(Function(c) AscW(c) >= 250).Distinct()), ZK.LabelStrWord)
     End Sub
 
     ''' <summary>A listener on a free port that answers each frame with Reply(frame), or nothing.</summary>
