@@ -44,7 +44,7 @@ Module MainFun_APC615
                 Else
                     InData.CopyTo(BitData, 0)
                 End If
-                If ReadWriteData(ModAddr, 3, Mod_Enum_615.JianKongAddr, 246, 0) = False Then
+                If ReadWriteData(ModAddr, 3, Mod_Enum_615.JianKongAddr, JianKong.总数, 0) = False Then
                     WorkNum = 0
                     Exit Sub
                 Else
@@ -128,7 +128,7 @@ Module MainFun_APC615
                 If ComCmd.ReadUcode = True Then Exit Sub
                 If Com_Hold = True Then Exit Sub
                 ProgressBar.Visible = True
-                ProgressBar.Value = CType(10, Integer)
+                ProgressBar.Value = 10
                 ' BigConfig_1600 is read first, and RestoreInitPassword runs after it whether it
                 ' succeeds or fails.
                 If BigConfig_1600.ReadConfig = False Then
@@ -140,7 +140,7 @@ Module MainFun_APC615
                     Exit Sub
                 End If
                 RestoreInitPassword()
-                ProgressBar.Value = CType(15, Integer)
+                ProgressBar.Value = 15
                 If BigConfig_1100.ReadConfig = False Then
                     WorkNum = 0
                     ComCmd.RConfig = False
@@ -148,7 +148,7 @@ Module MainFun_APC615
                     MsgBox(Info(info_Text.读取数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
                 End If
-                ProgressBar.Value = CType(20, Integer)
+                ProgressBar.Value = 20
                 If BigConfig_1200.ReadConfig = False Then
                     WorkNum = 0
                     ComCmd.RConfig = False
@@ -156,7 +156,7 @@ Module MainFun_APC615
                     MsgBox(Info(info_Text.读取数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
                 End If
-                ProgressBar.Value = CType(30, Integer)
+                ProgressBar.Value = 30
                 If BigConfig_2000.ReadConfig = False Then
                     WorkNum = 0
                     ComCmd.RConfig = False
@@ -164,7 +164,7 @@ Module MainFun_APC615
                     MsgBox(Info(info_Text.读取数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
                 End If
-                ProgressBar.Value = CType(50, Integer)
+                ProgressBar.Value = 50
                 If BigConfig_2500.ReadConfig = False Then
                     WorkNum = 0
                     ComCmd.RConfig = False
@@ -172,7 +172,7 @@ Module MainFun_APC615
                     MsgBox(Info(info_Text.读取数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
                 End If
-                ProgressBar.Value = CType(70, Integer)
+                ProgressBar.Value = 70
                 If BigConfig_3000.ReadConfig = False Then
                     WorkNum = 0
                     ComCmd.RConfig = False
@@ -180,7 +180,7 @@ Module MainFun_APC615
                     MsgBox(Info(info_Text.读取数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
                 End If
-                ProgressBar.Value = CType(80, Integer)
+                ProgressBar.Value = 80
                 If BigConfig_4300.ReadConfig = False Then
                     WorkNum = 0
                     ComCmd.RConfig = False
@@ -188,7 +188,7 @@ Module MainFun_APC615
                     MsgBox(Info(info_Text.读取数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
                 End If
-                ProgressBar.Value = CType(90, Integer)
+                ProgressBar.Value = 90
                 If BigConfig_4800.ReadConfig = False Then
                     WorkNum = 0
                     ComCmd.RConfig = False
@@ -196,7 +196,7 @@ Module MainFun_APC615
                     MsgBox(Info(info_Text.读取数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
                 End If
-                ProgressBar.Value = CType(100, Integer)
+                ProgressBar.Value = 100
                 ProgressBar.Visible = False
                 ProgressBar.Value = 0
                 ComCmd.RConfig = False
@@ -246,7 +246,7 @@ Module MainFun_APC615
                 End If
                 If ComCmd.WriteChars = True Then Exit Sub
                 ProgressBar.Visible = True
-                ProgressBar.Value = CType(5, Integer)
+                ProgressBar.Value = 5
                 If BigConfig_1600.ReadModValue = False Then
                     WorkNum = 0
                     RestoreInitPassword()
@@ -255,7 +255,7 @@ Module MainFun_APC615
                     MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
                 End If
-                ProgressBar.Value = CType(10, Integer)
+                ProgressBar.Value = 10
                 If BigConfig_1100.ReadModValue = False Then
                     WorkNum = 0
                     RestoreInitPassword()
@@ -264,7 +264,7 @@ Module MainFun_APC615
                     MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
                 End If
-                ProgressBar.Value = CType(15, Integer)
+                ProgressBar.Value = 15
                 If BigConfig_1200.ReadModValue = False Then
                     WorkNum = 0
                     RestoreInitPassword()
@@ -273,7 +273,7 @@ Module MainFun_APC615
                     MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
                 End If
-                ProgressBar.Value = CType(20, Integer)
+                ProgressBar.Value = 20
                 If BigConfig_2000.ReadModValue = False Then
                     WorkNum = 0
                     RestoreInitPassword()
@@ -282,7 +282,7 @@ Module MainFun_APC615
                     MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
                 End If
-                ProgressBar.Value = CType(25, Integer)
+                ProgressBar.Value = 25
                 If BigConfig_2500.ReadModValue = False Then
                     WorkNum = 0
                     RestoreInitPassword()
@@ -291,7 +291,7 @@ Module MainFun_APC615
                     MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
                 End If
-                ProgressBar.Value = CType(30, Integer)
+                ProgressBar.Value = 30
                 If BigConfig_3000.ReadModValue = False Then
                     WorkNum = 0
                     RestoreInitPassword()
@@ -300,7 +300,7 @@ Module MainFun_APC615
                     MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
                 End If
-                ProgressBar.Value = CType(35, Integer)
+                ProgressBar.Value = 35
                 If BigConfig_4300.ReadModValue = False Then
                     WorkNum = 0
                     RestoreInitPassword()
@@ -309,7 +309,7 @@ Module MainFun_APC615
                     MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
                 End If
-                ProgressBar.Value = CType(40, Integer)
+                ProgressBar.Value = 40
                 If BigConfig_4800.ReadModValue = False Then
                     WorkNum = 0
                     RestoreInitPassword()
@@ -477,7 +477,7 @@ Module MainFun_APC615
                 Exit Sub
             Case 12 '擦除字库
                 If ComCmd.WriteClearFlash = False Then Exit Sub
-                ProgressBar.Value = CType(0, Integer)
+                ProgressBar.Value = 0
                 ProgressBar.Visible = True
                 ClrFlashZK()
                 ComCmd.WriteClearFlash = False
@@ -509,7 +509,7 @@ Module MainFun_APC615
                 ' Cleared before reading. If a read fails, WorkNum 0 sends the cycle to step 1,
                 ' which sets ReadUcode again and jumps straight back here.
                 ComCmd.ReadUcode = False
-                If ReadWriteData(ModAddr, 3, 20000, 4, 0) = False Then
+                If ReadWriteData(ModAddr, 3, ZK.ChineseUcode_Addr, 4, 0) = False Then
                     WorkNum = 0
                     Exit Sub
                 End If
@@ -526,7 +526,7 @@ Module MainFun_APC615
                 ' The four sections follow one another from register 20004 in the order of the
                 ' counts just read, and the loops below use running offsets into InData. A total
                 ' above 65535 makes the UInt16 conversion throw.
-                If ReadWriteData(ModAddr, 3, 20004, CType(ZK.ZK_Num_HZ + ZK.ZK_Num_OHZ + ZK.ZK_Num_OASC + ZK.ZK_Num_Label, UInt16), 0) = False Then
+                If ReadWriteData(ModAddr, 3, ZK.ChineseUcode_Addr + 4, CType(ZK.ZK_Num_HZ + ZK.ZK_Num_OHZ + ZK.ZK_Num_OASC + ZK.ZK_Num_Label, UInt16), 0) = False Then
                     WorkNum = 0
                     Exit Sub
                 End If
@@ -569,12 +569,12 @@ Module MainFun_APC615
         End Select
     End Sub
     ''' <summary>
-    ''' Resets entry 3 of BigConfig_1600 to its InitValue and clears IFWriteContrPassword. It is
+    ''' Resets the password entry (口令设置) of BigConfig_1600 to its InitValue and clears IFWriteContrPassword. It is
     ''' called after every BigConfig_1600 read in step 6 and on every failure in step 7.
     ''' </summary>
     Public Sub RestoreInitPassword()
         IFWriteContrPassword = False
-        BigConfig_1600.ConfigList(3).IndataValue = BigConfig_1600.ConfigList(3).InitValue
+        BigConfig_1600.ConfigList(Config_1600.口令设置).IndataValue = BigConfig_1600.ConfigList(Config_1600.口令设置).InitValue
     End Sub
 
     ''' <summary>

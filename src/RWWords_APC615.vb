@@ -556,7 +556,7 @@ L1:
         Dim ZiKuIndex As UInt16
         If ZK.WStrWordUcodeFlag Then
             ZiKuIndex = 2
-            ReadWriteData(0, 6, 20000, Len(ZK.StrWord), 0)
+            ReadWriteData(0, 6, ZK.ChineseUcode_Addr, Len(ZK.StrWord), 0)
         Else
             ZiKuIndex = 2
         End If
@@ -565,7 +565,7 @@ L1:
         Else
             Define_APC615.ProgressBar.Value = 80
         End If
-        If Not ReadWriteZiKu(0, 10, 20000 + ZiKuIndex, Len(ZK.ByteNum), ZK.ByteNum) Then
+        If Not ReadWriteZiKu(0, 10, ZK.ChineseUcode_Addr + ZiKuIndex, Len(ZK.ByteNum), ZK.ByteNum) Then
             MsgBox(Info(ParaSet_APC615.info_Text.写入数据失败))
             WorkNum = 0
             Exit Sub
@@ -586,7 +586,7 @@ L1:
         End If
         ' Nothing is sent when both tables are empty.
         If Len(ZK.ByteNum) > 0 Then
-            If Not ReadWriteZiKu(0, 10, 20000 + ZiKuIndex, Len(ZK.ByteNum), ZK.ByteNum) Then
+            If Not ReadWriteZiKu(0, 10, ZK.ChineseUcode_Addr + ZiKuIndex, Len(ZK.ByteNum), ZK.ByteNum) Then
                 MsgBox(Info(ParaSet_APC615.info_Text.写入数据失败))
                 WorkNum = 0
                 Exit Sub
