@@ -7,42 +7,42 @@ Module RWWords_APC615
 
         ' Each label takes ten registers from the given offset. Get_Monitor_string and
         ' Set_Config_string_Position use the same offsets.
-        Config_string.传感器1字符串 = string_Conversion_B(BigConfig_2000, 34) '传感器标签1
-        Config_string.传感器2字符串 = string_Conversion_B(BigConfig_2000, 86) '传感器标签2
-        Config_string.传感器3字符串 = string_Conversion_B(BigConfig_2000, 135) '传感器标签3
-        Config_string.传感器4字符串 = string_Conversion_B(BigConfig_2000, 179) '传感器标签4
-        Config_string.传感器5字符串 = string_Conversion_B(BigConfig_2000, 251) '传感器标签5
-        Config_string.传感器6字符串 = string_Conversion_B(BigConfig_2000, 295) '传感器标签6
-        Config_string.开关量输入口1显示字符串 = string_Conversion_B(BigConfig_2500, 5) '开关量输入口1名称
-        Config_string.开关量输入口2显示字符串 = string_Conversion_B(BigConfig_2500, 20) '开关量输入口2名称
-        Config_string.开关量输入口3显示字符串 = string_Conversion_B(BigConfig_2500, 35) '开关量输入口3名称
-        Config_string.开关量输入口4显示字符串 = string_Conversion_B(BigConfig_2500, 50) '开关量输入口4名称
-        Config_string.开关量输入口5显示字符串 = string_Conversion_B(BigConfig_2500, 65) '开关量输入口5名称
-        Config_string.维护1标签 = string_Conversion_B(BigConfig_4800, 10) '维护1标签
-        Config_string.维护2标签 = string_Conversion_B(BigConfig_4800, 30) '维护2标签
-        Config_string.维护3标签 = string_Conversion_B(BigConfig_4800, 50) '维护3标签
-        Config_string.维护4标签 = string_Conversion_B(BigConfig_4800, 70) '维护4标签
-        Config_string.维护5标签 = string_Conversion_B(BigConfig_4800, 90) '维护5标签
+        Config_string.传感器1字符串 = string_Conversion_B(BigConfig_2000, Config_2000.传感器1字符串1) '传感器标签1
+        Config_string.传感器2字符串 = string_Conversion_B(BigConfig_2000, Config_2000.传感器2字符串1) '传感器标签2
+        Config_string.传感器3字符串 = string_Conversion_B(BigConfig_2000, Config_2000.传感器3字符串1) '传感器标签3
+        Config_string.传感器4字符串 = string_Conversion_B(BigConfig_2000, Config_2000.传感器4字符串1) '传感器标签4
+        Config_string.传感器5字符串 = string_Conversion_B(BigConfig_2000, Config_2000.传感器5字符串1) '传感器标签5
+        Config_string.传感器6字符串 = string_Conversion_B(BigConfig_2000, Config_2000.传感器6字符串1) '传感器标签6
+        Config_string.开关量输入口1显示字符串 = string_Conversion_B(BigConfig_2500, Config_2500.开关量输入口1显示字符串1) '开关量输入口1名称
+        Config_string.开关量输入口2显示字符串 = string_Conversion_B(BigConfig_2500, Config_2500.开关量输入口2显示字符串1) '开关量输入口2名称
+        Config_string.开关量输入口3显示字符串 = string_Conversion_B(BigConfig_2500, Config_2500.开关量输入口3显示字符串1) '开关量输入口3名称
+        Config_string.开关量输入口4显示字符串 = string_Conversion_B(BigConfig_2500, Config_2500.开关量输入口4显示字符串1) '开关量输入口4名称
+        Config_string.开关量输入口5显示字符串 = string_Conversion_B(BigConfig_2500, Config_2500.开关量输入口5显示字符串1) '开关量输入口5名称
+        Config_string.维护1标签 = string_Conversion_B(BigConfig_4800, Config_4800.维护1字符串1) '维护1标签
+        Config_string.维护2标签 = string_Conversion_B(BigConfig_4800, Config_4800.维护2字符串1) '维护2标签
+        Config_string.维护3标签 = string_Conversion_B(BigConfig_4800, Config_4800.维护3字符串1) '维护3标签
+        Config_string.维护4标签 = string_Conversion_B(BigConfig_4800, Config_4800.维护4字符串1) '维护4标签
+        Config_string.维护5标签 = string_Conversion_B(BigConfig_4800, Config_4800.维护5字符串1) '维护5标签
     End Sub
 
     Sub Get_Monitor_string()
 
-        Monitor_string.传感器1字符串 = string_Conversion_B(BigConfig_2000, 34) '传感器标签1
-        Monitor_string.传感器2字符串 = string_Conversion_B(BigConfig_2000, 86) '传感器标签2
-        Monitor_string.传感器3字符串 = string_Conversion_B(BigConfig_2000, 135) '传感器标签3
-        Monitor_string.传感器4字符串 = string_Conversion_B(BigConfig_2000, 179) '传感器标签4
-        Monitor_string.传感器5字符串 = string_Conversion_B(BigConfig_2000, 251) '传感器标签5
-        Monitor_string.传感器6字符串 = string_Conversion_B(BigConfig_2000, 295) '传感器标签6
-        Monitor_string.开关量输入口1显示字符串 = string_Conversion_B(BigConfig_2500, 5) '开关量输入口1名称
-        Monitor_string.开关量输入口2显示字符串 = string_Conversion_B(BigConfig_2500, 20) '开关量输入口2名称
-        Monitor_string.开关量输入口3显示字符串 = string_Conversion_B(BigConfig_2500, 35) '开关量输入口3名称
-        Monitor_string.开关量输入口4显示字符串 = string_Conversion_B(BigConfig_2500, 50) '开关量输入口4名称
-        Monitor_string.开关量输入口5显示字符串 = string_Conversion_B(BigConfig_2500, 65) '开关量输入口5名称
-        Monitor_string.维护1标签 = string_Conversion_B(BigConfig_4800, 10) '维护1标签
-        Monitor_string.维护2标签 = string_Conversion_B(BigConfig_4800, 30) '维护2标签
-        Monitor_string.维护3标签 = string_Conversion_B(BigConfig_4800, 50) '维护3标签
-        Monitor_string.维护4标签 = string_Conversion_B(BigConfig_4800, 70) '维护4标签
-        Monitor_string.维护5标签 = string_Conversion_B(BigConfig_4800, 90) '维护5标签
+        Monitor_string.传感器1字符串 = string_Conversion_B(BigConfig_2000, Config_2000.传感器1字符串1) '传感器标签1
+        Monitor_string.传感器2字符串 = string_Conversion_B(BigConfig_2000, Config_2000.传感器2字符串1) '传感器标签2
+        Monitor_string.传感器3字符串 = string_Conversion_B(BigConfig_2000, Config_2000.传感器3字符串1) '传感器标签3
+        Monitor_string.传感器4字符串 = string_Conversion_B(BigConfig_2000, Config_2000.传感器4字符串1) '传感器标签4
+        Monitor_string.传感器5字符串 = string_Conversion_B(BigConfig_2000, Config_2000.传感器5字符串1) '传感器标签5
+        Monitor_string.传感器6字符串 = string_Conversion_B(BigConfig_2000, Config_2000.传感器6字符串1) '传感器标签6
+        Monitor_string.开关量输入口1显示字符串 = string_Conversion_B(BigConfig_2500, Config_2500.开关量输入口1显示字符串1) '开关量输入口1名称
+        Monitor_string.开关量输入口2显示字符串 = string_Conversion_B(BigConfig_2500, Config_2500.开关量输入口2显示字符串1) '开关量输入口2名称
+        Monitor_string.开关量输入口3显示字符串 = string_Conversion_B(BigConfig_2500, Config_2500.开关量输入口3显示字符串1) '开关量输入口3名称
+        Monitor_string.开关量输入口4显示字符串 = string_Conversion_B(BigConfig_2500, Config_2500.开关量输入口4显示字符串1) '开关量输入口4名称
+        Monitor_string.开关量输入口5显示字符串 = string_Conversion_B(BigConfig_2500, Config_2500.开关量输入口5显示字符串1) '开关量输入口5名称
+        Monitor_string.维护1标签 = string_Conversion_B(BigConfig_4800, Config_4800.维护1字符串1) '维护1标签
+        Monitor_string.维护2标签 = string_Conversion_B(BigConfig_4800, Config_4800.维护2字符串1) '维护2标签
+        Monitor_string.维护3标签 = string_Conversion_B(BigConfig_4800, Config_4800.维护3字符串1) '维护3标签
+        Monitor_string.维护4标签 = string_Conversion_B(BigConfig_4800, Config_4800.维护4字符串1) '维护4标签
+        Monitor_string.维护5标签 = string_Conversion_B(BigConfig_4800, Config_4800.维护5字符串1) '维护5标签
     End Sub
 
     Function string_Conversion_B(ByVal RWcon As APC615.APC615RWConfig, ByVal N As Short) As String
@@ -122,37 +122,37 @@ Module RWWords_APC615
         ' WriteZiKu must run before each string_Conversion_A, because it adds any new character to
         ' LabelStrWord, where string_Conversion_A then looks it up.
         WriteZiKu(Config_string.传感器1字符串, True)
-        string_Conversion_A(Config_string.传感器1字符串, BigConfig_2000, 34)
+        string_Conversion_A(Config_string.传感器1字符串, BigConfig_2000, Config_2000.传感器1字符串1)
         WriteZiKu(Config_string.传感器2字符串, True)
-        string_Conversion_A(Config_string.传感器2字符串, BigConfig_2000, 86)
+        string_Conversion_A(Config_string.传感器2字符串, BigConfig_2000, Config_2000.传感器2字符串1)
         WriteZiKu(Config_string.传感器3字符串, True)
-        string_Conversion_A(Config_string.传感器3字符串, BigConfig_2000, 135)
+        string_Conversion_A(Config_string.传感器3字符串, BigConfig_2000, Config_2000.传感器3字符串1)
         WriteZiKu(Config_string.传感器4字符串, True)
-        string_Conversion_A(Config_string.传感器4字符串, BigConfig_2000, 179)
+        string_Conversion_A(Config_string.传感器4字符串, BigConfig_2000, Config_2000.传感器4字符串1)
         WriteZiKu(Config_string.传感器5字符串, True)
-        string_Conversion_A(Config_string.传感器5字符串, BigConfig_2000, 251)
+        string_Conversion_A(Config_string.传感器5字符串, BigConfig_2000, Config_2000.传感器5字符串1)
         WriteZiKu(Config_string.传感器6字符串, True)
-        string_Conversion_A(Config_string.传感器6字符串, BigConfig_2000, 295)
+        string_Conversion_A(Config_string.传感器6字符串, BigConfig_2000, Config_2000.传感器6字符串1)
         WriteZiKu(Config_string.开关量输入口1显示字符串, True)
-        string_Conversion_A(Config_string.开关量输入口1显示字符串, BigConfig_2500, 5)
+        string_Conversion_A(Config_string.开关量输入口1显示字符串, BigConfig_2500, Config_2500.开关量输入口1显示字符串1)
         WriteZiKu(Config_string.开关量输入口2显示字符串, True)
-        string_Conversion_A(Config_string.开关量输入口2显示字符串, BigConfig_2500, 20)
+        string_Conversion_A(Config_string.开关量输入口2显示字符串, BigConfig_2500, Config_2500.开关量输入口2显示字符串1)
         WriteZiKu(Config_string.开关量输入口3显示字符串, True)
-        string_Conversion_A(Config_string.开关量输入口3显示字符串, BigConfig_2500, 35)
+        string_Conversion_A(Config_string.开关量输入口3显示字符串, BigConfig_2500, Config_2500.开关量输入口3显示字符串1)
         WriteZiKu(Config_string.开关量输入口4显示字符串, True)
-        string_Conversion_A(Config_string.开关量输入口4显示字符串, BigConfig_2500, 50)
+        string_Conversion_A(Config_string.开关量输入口4显示字符串, BigConfig_2500, Config_2500.开关量输入口4显示字符串1)
         WriteZiKu(Config_string.开关量输入口5显示字符串, True)
-        string_Conversion_A(Config_string.开关量输入口5显示字符串, BigConfig_2500, 65)
+        string_Conversion_A(Config_string.开关量输入口5显示字符串, BigConfig_2500, Config_2500.开关量输入口5显示字符串1)
         WriteZiKu(Config_string.维护1标签, True)
-        string_Conversion_A(Config_string.维护1标签, BigConfig_4800, 10)
+        string_Conversion_A(Config_string.维护1标签, BigConfig_4800, Config_4800.维护1字符串1)
         WriteZiKu(Config_string.维护2标签, True)
-        string_Conversion_A(Config_string.维护2标签, BigConfig_4800, 30)
+        string_Conversion_A(Config_string.维护2标签, BigConfig_4800, Config_4800.维护2字符串1)
         WriteZiKu(Config_string.维护3标签, True)
-        string_Conversion_A(Config_string.维护3标签, BigConfig_4800, 50)
+        string_Conversion_A(Config_string.维护3标签, BigConfig_4800, Config_4800.维护3字符串1)
         WriteZiKu(Config_string.维护4标签, True)
-        string_Conversion_A(Config_string.维护4标签, BigConfig_4800, 70)
+        string_Conversion_A(Config_string.维护4标签, BigConfig_4800, Config_4800.维护4字符串1)
         WriteZiKu(Config_string.维护5标签, True)
-        string_Conversion_A(Config_string.维护5标签, BigConfig_4800, 90)
+        string_Conversion_A(Config_string.维护5标签, BigConfig_4800, Config_4800.维护5字符串1)
     End Sub
 
     ''' <summary>
@@ -161,39 +161,39 @@ Module RWWords_APC615
     ''' True, and also to ZK.ByteNum. Without LabelStr it also appends the menu encoding to
     ''' ZK.MenuString.
     ''' </summary>
-    Sub WriteZiKu(ByVal DataGridstr As String, Optional ByVal LabelStr As Boolean = False)
+    Sub WriteZiKu(ByVal Text As String, Optional ByVal LabelStr As Boolean = False)
         Dim sj As Integer = 1
         Dim i As Integer = 1
-        Dim getUnicode As String
+        Dim Ch As String
         For i = 1 To 22
-            If Len(DataGridstr) < sj Then
-                getUnicode = " "
+            If Len(Text) < sj Then
+                Ch = " "
             Else
-                getUnicode = Mid(DataGridstr, sj, 1)
+                Ch = Mid(Text, sj, 1)
                 sj = sj + 1
             End If
 
-            If Asc(getUnicode) < 0 Or AscW(getUnicode) >= 128 Then
+            If Asc(Ch) < 0 Or AscW(Ch) >= 128 Then
 
-                If Asc(getUnicode) = 128 Or AscW(getUnicode) < 247 Then
+                If Asc(Ch) = 128 Or AscW(Ch) < 247 Then
                 Else
                     ' A wide character takes two cells, so i skips one. In the last cell there is
                     ' no room, so a space is used.
-                    If i = 22 Then getUnicode = " "
+                    If i = 22 Then Ch = " "
                     i = i + 1
-                    If InStr(ZK.StrWord, getUnicode, vbTextCompare) = 0 And InStr(ZK.OtherStrWord, getUnicode, vbTextCompare) = 0 Then '该字库既不是汉字库也不是其他字库
+                    If InStr(ZK.StrWord, Ch, vbTextCompare) = 0 And InStr(ZK.OtherStrWord, Ch, vbTextCompare) = 0 Then '该字库既不是汉字库也不是其他字库
                         If Not LabelStr Then
-                            ZK.OtherStrWord = ZK.OtherStrWord + getUnicode
+                            ZK.OtherStrWord = ZK.OtherStrWord + Ch
                             ' Adding 65536 forces five hex digits, so Mid$ yields four zero-padded
                             ' ones. Example: U+4E2D gives "14E2D", stored as "4E2D".
-                            ZK.OtherStrWordUcode = ZK.OtherStrWordUcode + Mid$(Hex$(AscW(getUnicode) + 65536), 2, 4)
-                            ZK.ByteNum = ZK.ByteNum & getUnicode
+                            ZK.OtherStrWordUcode = ZK.OtherStrWordUcode + Mid$(Hex$(AscW(Ch) + 65536), 2, 4)
+                            ZK.ByteNum = ZK.ByteNum & Ch
                             ZK.ZK_Num_OHZ = ZK.ZK_Num_OHZ + 1
                         Else
-                            If InStr(ZK.LabelStrWord, getUnicode, vbTextCompare) = 0 Then
-                                ZK.LabelStrWord = ZK.LabelStrWord + getUnicode
-                                ZK.LabelStrWordUcode = ZK.LabelStrWordUcode + Mid$(Hex$(AscW(getUnicode) + 65536), 2, 4)
-                                ZK.ByteNum = ZK.ByteNum & getUnicode
+                            If InStr(ZK.LabelStrWord, Ch, vbTextCompare) = 0 Then
+                                ZK.LabelStrWord = ZK.LabelStrWord + Ch
+                                ZK.LabelStrWordUcode = ZK.LabelStrWordUcode + Mid$(Hex$(AscW(Ch) + 65536), 2, 4)
+                                ZK.ByteNum = ZK.ByteNum & Ch
                                 ZK.ZK_Num_Label = ZK.ZK_Num_Label + 1
                             End If
                         End If
@@ -204,14 +204,14 @@ Module RWWords_APC615
                 End If
             End If
             If Not LabelStr Then
-                If InStr(ZK.StrWord, getUnicode, vbTextCompare) > 0 Then
+                If InStr(ZK.StrWord, Ch, vbTextCompare) > 0 Then
                     ' A StrWord character is written as 64000 plus its 0-based index. OtherStrWord
                     ' positions follow after all of StrWord.
-                    ZK.MenuString = ZK.MenuString & Hex$(InStr(ZK.StrWord, getUnicode, vbTextCompare) + 64000 - 1)
-                ElseIf InStr(ZK.OtherStrWord, getUnicode, vbTextCompare) > 0 Then
-                    ZK.MenuString = ZK.MenuString & Hex$(InStr(ZK.OtherStrWord, getUnicode, vbTextCompare) + 64000 + Len(ZK.StrWord) - 1)
+                    ZK.MenuString = ZK.MenuString & Hex$(InStr(ZK.StrWord, Ch, vbTextCompare) + 64000 - 1)
+                ElseIf InStr(ZK.OtherStrWord, Ch, vbTextCompare) > 0 Then
+                    ZK.MenuString = ZK.MenuString & Hex$(InStr(ZK.OtherStrWord, Ch, vbTextCompare) + 64000 + Len(ZK.StrWord) - 1)
                 Else
-                    ZK.MenuString = ZK.MenuString & Hex$(Asc(getUnicode))
+                    ZK.MenuString = ZK.MenuString & Hex$(Asc(Ch))
                 End If
             End If
         Next
@@ -220,13 +220,13 @@ Module RWWords_APC615
     Sub string_Conversion_A(ByVal inString As String, ByVal RWcon As APC615RWConfig, ByVal N As UInt16)
         Dim valNum As Short
         Dim padNum As Short
-        ' 511 cannot be a byte value, so it marks dat1, Ycount and dat3 as empty.
-        Const inVal As UInt16 = 511
+        ' 511 cannot be a byte value, so it marks LoByte, HiByte and TrailByte as empty.
+        Const NoByte As UInt16 = 511
         Dim inNum As Short
         Dim ValNo As UInt16
-        Dim dat1 As UInt16 = inVal
-        Dim Ycount As UInt16 = inVal
-        Dim dat3 As UInt16 = inVal
+        Dim LoByte As UInt16 = NoByte
+        Dim HiByte As UInt16 = NoByte
+        Dim TrailByte As UInt16 = NoByte
         If Len(inString) > 0 Then
             For valNum = 1 To Len(inString)
                 Dim inData As String
@@ -235,69 +235,69 @@ Module RWWords_APC615
                     '代表此时取的是汉字库的数据
                     '说明是属于补充汉字库
                     inNum = inNum + 1                                               '这边取得是汉字位数
-                    Ycount = InStr(ZK.StrWord, inData, vbTextCompare)               '先判断目前的字是否存在汉字库中
-                    If Ycount = 0 Then
-                        Ycount = InStr(ZK.OtherStrWord, inData, vbTextCompare) + Len(ZK.StrWord)
+                    HiByte = InStr(ZK.StrWord, inData, vbTextCompare)               '先判断目前的字是否存在汉字库中
+                    If HiByte = 0 Then
+                        HiByte = InStr(ZK.OtherStrWord, inData, vbTextCompare) + Len(ZK.StrWord)
                         ' If the sum still equals Len(ZK.StrWord), InStr found nothing in
                         ' OtherStrWord, so LabelStrWord is tried next.
-                        If Ycount = Len(ZK.StrWord) Then
-                            Ycount = InStr(ZK.LabelStrWord, inData, vbTextCompare) + Len(ZK.StrWord) + Len(ZK.OtherStrWord)
+                        If HiByte = Len(ZK.StrWord) Then
+                            HiByte = InStr(ZK.LabelStrWord, inData, vbTextCompare) + Len(ZK.StrWord) + Len(ZK.OtherStrWord)
                         End If
                     End If
                     ' A result of 0 is written as two spaces.
-                    If Ycount = 0 Then
-                        Ycount = 32
-                        dat3 = 32
+                    If HiByte = 0 Then
+                        HiByte = 32
+                        TrailByte = 32
                     Else
                         ' Turns the 1-based position into a lead byte of 250 plus the high part,
                         ' and a trailing byte. Example: position 300 gives index 299, lead 251,
                         ' trailing byte 43.
-                        Ycount = Ycount - 1
-                        dat3 = Ycount Mod 256
-                        Ycount = 250 + Ycount \ 256
+                        HiByte = HiByte - 1
+                        TrailByte = HiByte Mod 256
+                        HiByte = 250 + HiByte \ 256
                     End If
                 Else
                     '单字节
-                    Ycount = Asc(inData)
-                    dat3 = inVal
+                    HiByte = Asc(inData)
+                    TrailByte = NoByte
                 End If
-                ' The first byte of a pair goes into dat1, the low half. For a wide character, the
-                ' lead moves into dat1 and its trailing byte waits in Ycount.
-                If dat1 = inVal Then
-                    dat1 = Ycount
-                    Ycount = dat3
-                    dat3 = inVal
+                ' The first byte of a pair goes into LoByte, the low half. For a wide character, the
+                ' lead moves into LoByte and its trailing byte waits in HiByte.
+                If LoByte = NoByte Then
+                    LoByte = HiByte
+                    HiByte = TrailByte
+                    TrailByte = NoByte
                 End If
-                If Not (Ycount = inVal) Then
+                If Not (HiByte = NoByte) Then
                     ' The tenth register is the last one. A lead byte in its high half would lose
-                    ' its trailing byte (still held in dat3), so a space replaces it.
+                    ' its trailing byte (still held in TrailByte), so a space replaces it.
                     If ValNo = 9 Then
-                        If Ycount >= 250 And dat3 <> inVal Then Ycount = 32
+                        If HiByte >= 250 And TrailByte <> NoByte Then HiByte = 32
                     End If
                     ' The high byte holds the later character and the low byte the earlier one,
                     ' matching the swap in string_Conversion_B.
-                    RWcon.ConfigList(N + ValNo).IndataValue = (Ycount << 8) + dat1
+                    RWcon.ConfigList(N + ValNo).IndataValue = (HiByte << 8) + LoByte
                     ' After the tenth register the rest of the string is dropped. Padding is
                     ' skipped because the field is full.
                     If ValNo >= 9 Then Exit Sub  '当写至最第40组后的时候，到此为止结束写数据
                     ' A trailing byte left over from a character that straddles two registers
                     ' starts the next register.
-                    dat1 = dat3
-                    Ycount = inVal
-                    dat3 = inVal
+                    LoByte = TrailByte
+                    HiByte = NoByte
+                    TrailByte = NoByte
                     ValNo = ValNo + 1  '这边只有不满足了前面的if,才加
                 End If
             Next
-            ' Pads the unused part of the 20-byte field with 0x20. A byte still held in dat1
+            ' Pads the unused part of the 20-byte field with 0x20. A byte still held in LoByte
             ' becomes the low half of the next register, which each even byte position completes.
-            If dat1 = inVal Then dat1 = &H20
-            Ycount = &H20
-            dat3 = &H20
+            If LoByte = NoByte Then LoByte = &H20
+            HiByte = &H20
+            TrailByte = &H20
             For padNum = valNum + inNum To 20
                 If padNum Mod 2 = 0 Then
-                    RWcon.ConfigList(N + ValNo).IndataValue = (Ycount << 8) + dat1
+                    RWcon.ConfigList(N + ValNo).IndataValue = (HiByte << 8) + LoByte
                     ValNo = ValNo + 1
-                    dat1 = &H20
+                    LoByte = &H20
                 End If
             Next
         Else
@@ -325,7 +325,7 @@ Module RWWords_APC615
         Dim TotalNum As Byte = 3                            '为了重发设置的
         ' 656 / 12.5 is 52.48, stored in a UInt16 as 52. So each frame carries at most 52 hex
         ' characters, 26 bytes.
-        Dim ReadMaxLength As UInt16 = 656 / 12.5            '此数值为修改后的数值.
+        Dim ReadMaxLength As UInt16 = 656 / 12.5
         InLength = 0
         Dim k As UInt16
         Dim Ldata As UInt16
@@ -477,23 +477,23 @@ L1:
             ' Example: 356 glyphs give 100 * 24 / 2048 = 1.17, stored as 1, so two pages. A total
             ' under 256 would be negative, which a Byte cannot hold.
             ZK_Num = (ZK.ZK_Num_OHZ + ZK.ZK_Num_Label + ZK.ZK_Num_HZ - 256) * 24 / 2048    '查看是否超过了2048个字节
-            For widthNum As Integer = 0 To ZK_Num
+            For Page As Integer = 0 To ZK_Num
                 ' Each page gets function-9 commands 0 and then 1 before data is written.
                 ' WriteFlashZK sends 2 after the data.
-                If Not ReadWriteZiKu(0, 9, 134471680 + 2048 * widthNum, 0) Then WorkNum = 0 : Exit Sub   'up extra cache data to eeprom
-                If Not ReadWriteZiKu(0, 9, 134471680 + 2048 * widthNum, 1) Then WorkNum = 0 : Exit Sub
+                If Not ReadWriteZiKu(0, 9, 134471680 + 2048 * Page, 0) Then WorkNum = 0 : Exit Sub   'up extra cache data to eeprom
+                If Not ReadWriteZiKu(0, 9, 134471680 + 2048 * Page, 1) Then WorkNum = 0 : Exit Sub
             Next
             Define_APC615.ProgressBar.Value = 5
-            If Not ReadWriteZiKu(0, 9, 134473728, 0) Then WorkNum = 0 : Exit Sub   'up extra cache data to eeprom
-            If Not ReadWriteZiKu(0, 9, 134473728, 1) Then WorkNum = 0 : Exit Sub
+            If Not ReadWriteZiKu(0, 9, ZK.Other_Addr, 0) Then WorkNum = 0 : Exit Sub   'up extra cache data to eeprom
+            If Not ReadWriteZiKu(0, 9, ZK.Other_Addr, 1) Then WorkNum = 0 : Exit Sub
             If ZK.WritingLang Then
                 Define_APC615.ProgressBar.Value = 10
             Else
                 Define_APC615.ProgressBar.Value = 15
             End If
         ElseIf ZK.WriteOther Then
-            If Not ReadWriteZiKu(0, 9, 134473728, 0) Then WorkNum = 0 : Exit Sub   'up extra cache data to eeprom
-            If Not ReadWriteZiKu(0, 9, 134473728, 1) Then WorkNum = 0 : Exit Sub
+            If Not ReadWriteZiKu(0, 9, ZK.Other_Addr, 0) Then WorkNum = 0 : Exit Sub   'up extra cache data to eeprom
+            If Not ReadWriteZiKu(0, 9, ZK.Other_Addr, 1) Then WorkNum = 0 : Exit Sub
         End If
     End Sub
 
@@ -536,12 +536,12 @@ L1:
             End If
         ElseIf ZK.WriteOther Then
             ' In this branch ZK.ByteNum is sent as the caller left it.
-            If Not ReadWriteZiKu(0, 10, 134473728, Len(ZK.ByteNum), ZK.ByteNum) Then
+            If Not ReadWriteZiKu(0, 10, ZK.Other_Addr, Len(ZK.ByteNum), ZK.ByteNum) Then
                 MsgBox(Info(ParaSet_APC615.info_Text.写入数据失败))
                 WorkNum = 0
                 Exit Sub
             End If
-            If Not ReadWriteZiKu(0, 9, 134473728, 2) Then WorkNum = 0 : Exit Sub
+            If Not ReadWriteZiKu(0, 9, ZK.Other_Addr, 2) Then WorkNum = 0 : Exit Sub
         End If
         ZK.ByteNum = ""
     End Sub
@@ -606,17 +606,17 @@ L1:
         ZK.ByteNum = ZK.MenuString
         ' n1 counts full 2048-byte pages, at two hex characters per byte. Example: 10000
         ' characters are 5000 bytes, so n1 = 2, leaving 1808 characters for a partial page at
-        ' 134447104 + 4096.
+        ' ZK.MainotherString_Addr + 4096.
         n1 = Len(ZK.ByteNum) \ 2 \ 2048
         ' An exact multiple needs no partial page. An empty menu string writes nothing at all.
         If Len(ZK.ByteNum) / 2 Mod 2048 = 0 Then
             For i = 0 To n1 - 1
-                If Not ReadWriteZiKu(0, 9, 134447104 + i * 2048, 0) Then
+                If Not ReadWriteZiKu(0, 9, ZK.MainotherString_Addr + i * 2048, 0) Then
                     WorkNum = 0
                     APC615Frm_Translate.Button2.Enabled = True
                     Exit Sub
                 End If
-                If Not ReadWriteZiKu(0, 9, 134447104 + i * 2048, 1) Then
+                If Not ReadWriteZiKu(0, 9, ZK.MainotherString_Addr + i * 2048, 1) Then
                     WorkNum = 0
                     APC615Frm_Translate.Button2.Enabled = True
                     Exit Sub      '将第一类的字库数据写入FALSH
@@ -625,24 +625,24 @@ L1:
             Next
         Else
             For i = 0 To n1 - 1
-                If Not ReadWriteZiKu(0, 9, 134447104 + i * 2048, 0) Then
+                If Not ReadWriteZiKu(0, 9, ZK.MainotherString_Addr + i * 2048, 0) Then
                     WorkNum = 0
                     APC615Frm_Translate.Button2.Enabled = True
                     Exit Sub
                 End If
-                If Not ReadWriteZiKu(0, 9, 134447104 + i * 2048, 1) Then
+                If Not ReadWriteZiKu(0, 9, ZK.MainotherString_Addr + i * 2048, 1) Then
                     WorkNum = 0
                     APC615Frm_Translate.Button2.Enabled = True
                     Exit Sub      '将第一类的字库数据写入FALSH
                 End If
                 Define_APC615.ProgressBar.Value = 50 + CInt((5 * i) / n1)
             Next
-            If Not ReadWriteZiKu(0, 9, 134447104 + n1 * 2048, 0) Then
+            If Not ReadWriteZiKu(0, 9, ZK.MainotherString_Addr + n1 * 2048, 0) Then
                 WorkNum = 0
                 APC615Frm_Translate.Button2.Enabled = True
                 Exit Sub
             End If
-            If Not ReadWriteZiKu(0, 9, 134447104 + n1 * 2048, 1) Then
+            If Not ReadWriteZiKu(0, 9, ZK.MainotherString_Addr + n1 * 2048, 1) Then
                 WorkNum = 0
                 APC615Frm_Translate.Button2.Enabled = True
                 Exit Sub      '将第一类的字库数据写入FALSH
@@ -651,7 +651,7 @@ L1:
         If Len(ZK.ByteNum) / 2 Mod 2048 = 0 Then
             For i = 0 To n1 - 1
                 ' Each full page is 4096 hex characters (&H1000), sent as 2048 bytes.
-                If Not ReadWriteZiKu(0, 10, CUInt(134447104 + i * 2048), &H1000, ZK.ByteNum.Substring(i * 4096, 4096)) Then      '将第一类的字库数据写入FALSH
+                If Not ReadWriteZiKu(0, 10, CUInt(ZK.MainotherString_Addr + i * 2048), &H1000, ZK.ByteNum.Substring(i * 4096, 4096)) Then      '将第一类的字库数据写入FALSH
                     MsgBox(Info(ParaSet_APC615.info_Text.写入数据失败))
                     APC615Frm_Translate.Button2.Enabled = True
                     WorkNum = 0
@@ -661,7 +661,7 @@ L1:
             Next
         Else
             For i = 0 To n1 - 1
-                If Not ReadWriteZiKu(0, 10, CUInt(134447104 + i * 2048), &H1000, ZK.ByteNum.Substring(i * 4096, 4096)) Then      '将第一类的字库数据写入FALSH
+                If Not ReadWriteZiKu(0, 10, CUInt(ZK.MainotherString_Addr + i * 2048), &H1000, ZK.ByteNum.Substring(i * 4096, 4096)) Then      '将第一类的字库数据写入FALSH
                     MsgBox(Info(ParaSet_APC615.info_Text.写入数据失败))
                     APC615Frm_Translate.Button2.Enabled = True
                     WorkNum = 0
@@ -669,7 +669,7 @@ L1:
                 End If
                 Define_APC615.ProgressBar.Value = 57 + CInt((40 * i) / n1)
             Next
-            If Not ReadWriteZiKu(0, 10, 134447104 + n1 * 2048, Len(ZK.ByteNum) Mod 4096, ZK.ByteNum.Substring(n1 * 4096, Len(ZK.ByteNum) - n1 * 4096)) Then      '将第一类的字库数据写入FALSH
+            If Not ReadWriteZiKu(0, 10, ZK.MainotherString_Addr + n1 * 2048, Len(ZK.ByteNum) Mod 4096, ZK.ByteNum.Substring(n1 * 4096, Len(ZK.ByteNum) - n1 * 4096)) Then      '将第一类的字库数据写入FALSH
                 MsgBox(Info(ParaSet_APC615.info_Text.写入数据失败))
                 APC615Frm_Translate.Button2.Enabled = True
                 WorkNum = 0
