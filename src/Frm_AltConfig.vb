@@ -6,7 +6,7 @@ Public Class Frm_AltConfig
     ''' This only acts when the form becomes enabled again: ReadWriteFlag decides whether stored
     ''' values are reloaded into the fields or the current edits are written back.
     ''' </summary>
-    Private Sub Frm_Engine_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_AltConfig_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If Me.Enabled Then
             If APC.Common.ReadWriteFlag Then
                 ReadValue()
@@ -19,13 +19,13 @@ Public Class Frm_AltConfig
     ''' <summary>
     ''' Closing the form always writes the fields back, so edits are kept without a separate save.
     ''' </summary>
-    Private Sub Frm_Engine_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_AltConfig_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         WriteValue()
     End Sub
-    Private Sub Frm_Engine_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' A stored value of 3 in this entry selects MPa for all three pressure fields; any other
+    Private Sub Frm_AltConfig_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' A pressure display unit of MPa selects MPa for all three pressure fields; any other
         ' value falls back to kPa.
-        If BigConfig_2000.ConfigList(58 + 90).IndataValue = 3 Then
+        If BigConfig_2000.ConfigList(Config_2000.压力显示单位).IndataValue = Pressure_Unit.MPa Then
             PressureUnit = Pressure_Unit.MPa
             EditConfig_3.CUnit = "MPa"
             EditConfig_3.CRange = "(0-900.0)MPa"
@@ -75,20 +75,20 @@ Public Class Frm_AltConfig
         ' Preset 1 uses entries 38–41, preset 2 uses 42–45 and preset 3 uses 46–49, each in the
         ' order rated speed, idle %, pressure, then CAN centre. WriteValue must use the same
         ' mapping.
-        EditConfig_1.CValue = BigConfig_1200.ConfigList(38).IndataValue
-        EditConfig_2.CValue = BigConfig_1200.ConfigList(39).IndataValue
-        EditConfig_3.CValue = BigConfig_1200.ConfigList(40).IndataValue
-        EditConfig_10.CValue = BigConfig_1200.ConfigList(41).IndataValue
+        EditConfig_1.CValue = BigConfig_1200.ConfigList(Config_1200.选择性配置1发动机额定转速).IndataValue
+        EditConfig_2.CValue = BigConfig_1200.ConfigList(Config_1200.选择性配置1发动机怠速).IndataValue
+        EditConfig_3.CValue = BigConfig_1200.ConfigList(Config_1200.选择性配置1额定出水压力).IndataValue
+        EditConfig_10.CValue = BigConfig_1200.ConfigList(Config_1200.选择性配置1中心SW1).IndataValue
 
-        EditConfig_6.CValue = BigConfig_1200.ConfigList(42).IndataValue
-        EditConfig_5.CValue = BigConfig_1200.ConfigList(43).IndataValue
-        EditConfig_4.CValue = BigConfig_1200.ConfigList(44).IndataValue
-        EditConfig_11.CValue = BigConfig_1200.ConfigList(45).IndataValue
+        EditConfig_6.CValue = BigConfig_1200.ConfigList(Config_1200.选择性配置2发动机额定转速).IndataValue
+        EditConfig_5.CValue = BigConfig_1200.ConfigList(Config_1200.选择性配置2发动机怠速).IndataValue
+        EditConfig_4.CValue = BigConfig_1200.ConfigList(Config_1200.选择性配置2额定出水压力).IndataValue
+        EditConfig_11.CValue = BigConfig_1200.ConfigList(Config_1200.选择性配置2中心SW1).IndataValue
 
-        EditConfig_9.CValue = BigConfig_1200.ConfigList(46).IndataValue
-        EditConfig_8.CValue = BigConfig_1200.ConfigList(47).IndataValue
-        EditConfig_7.CValue = BigConfig_1200.ConfigList(48).IndataValue
-        EditConfig_12.CValue = BigConfig_1200.ConfigList(49).IndataValue
+        EditConfig_9.CValue = BigConfig_1200.ConfigList(Config_1200.选择性配置3发动机额定转速).IndataValue
+        EditConfig_8.CValue = BigConfig_1200.ConfigList(Config_1200.选择性配置3发动机怠速).IndataValue
+        EditConfig_7.CValue = BigConfig_1200.ConfigList(Config_1200.选择性配置3额定出水压力).IndataValue
+        EditConfig_12.CValue = BigConfig_1200.ConfigList(Config_1200.选择性配置3中心SW1).IndataValue
     End Sub
     ''' <summary>
     ''' 写赋值
@@ -96,20 +96,20 @@ Public Class Frm_AltConfig
     ''' <remarks></remarks>
     Private Sub WriteValue()
         ' Each value is stored as UInt16, so it must fit in 0–65535.
-        BigConfig_1200.ConfigList(38).IndataValue = CType(EditConfig_1.CValue, UInt16)
-        BigConfig_1200.ConfigList(39).IndataValue = CType(EditConfig_2.CValue, UInt16)
-        BigConfig_1200.ConfigList(40).IndataValue = CType(EditConfig_3.CValue, UInt16)
-        BigConfig_1200.ConfigList(41).IndataValue = CType(EditConfig_10.CValue, UInt16)
+        BigConfig_1200.ConfigList(Config_1200.选择性配置1发动机额定转速).IndataValue = CType(EditConfig_1.CValue, UInt16)
+        BigConfig_1200.ConfigList(Config_1200.选择性配置1发动机怠速).IndataValue = CType(EditConfig_2.CValue, UInt16)
+        BigConfig_1200.ConfigList(Config_1200.选择性配置1额定出水压力).IndataValue = CType(EditConfig_3.CValue, UInt16)
+        BigConfig_1200.ConfigList(Config_1200.选择性配置1中心SW1).IndataValue = CType(EditConfig_10.CValue, UInt16)
 
-        BigConfig_1200.ConfigList(42).IndataValue = CType(EditConfig_6.CValue, UInt16)
-        BigConfig_1200.ConfigList(43).IndataValue = CType(EditConfig_5.CValue, UInt16)
-        BigConfig_1200.ConfigList(44).IndataValue = CType(EditConfig_4.CValue, UInt16)
-        BigConfig_1200.ConfigList(45).IndataValue = CType(EditConfig_11.CValue, UInt16)
+        BigConfig_1200.ConfigList(Config_1200.选择性配置2发动机额定转速).IndataValue = CType(EditConfig_6.CValue, UInt16)
+        BigConfig_1200.ConfigList(Config_1200.选择性配置2发动机怠速).IndataValue = CType(EditConfig_5.CValue, UInt16)
+        BigConfig_1200.ConfigList(Config_1200.选择性配置2额定出水压力).IndataValue = CType(EditConfig_4.CValue, UInt16)
+        BigConfig_1200.ConfigList(Config_1200.选择性配置2中心SW1).IndataValue = CType(EditConfig_11.CValue, UInt16)
 
-        BigConfig_1200.ConfigList(46).IndataValue = CType(EditConfig_9.CValue, UInt16)
-        BigConfig_1200.ConfigList(47).IndataValue = CType(EditConfig_8.CValue, UInt16)
-        BigConfig_1200.ConfigList(48).IndataValue = CType(EditConfig_7.CValue, UInt16)
-        BigConfig_1200.ConfigList(49).IndataValue = CType(EditConfig_12.CValue, UInt16)
+        BigConfig_1200.ConfigList(Config_1200.选择性配置3发动机额定转速).IndataValue = CType(EditConfig_9.CValue, UInt16)
+        BigConfig_1200.ConfigList(Config_1200.选择性配置3发动机怠速).IndataValue = CType(EditConfig_8.CValue, UInt16)
+        BigConfig_1200.ConfigList(Config_1200.选择性配置3额定出水压力).IndataValue = CType(EditConfig_7.CValue, UInt16)
+        BigConfig_1200.ConfigList(Config_1200.选择性配置3中心SW1).IndataValue = CType(EditConfig_12.CValue, UInt16)
     End Sub
 
     Private Sub EditConfig_2_CValueChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditConfig_1.CValueChange, EditConfig_2.CValueChange, EditConfig_10.CValueChange, EditConfig_12.CValueChange, EditConfig_11.CValueChange
