@@ -85,7 +85,7 @@ Partial Public Class Frm_GensState
     End If
     str = ID & "  " & Mid(str, 4, str.Length - 3)
     ' A config value of 0 shows MonitorStr instead, unless MonitorStr is blank or spaces.
-    If BigConfig_2500.ConfigList(0 + Index).ModValue = 0 Then
+    If BigConfig_2500.ConfigList(Index).ModValue = 0 Then
       Return IIf(Trim(MonitorStr) = "", str, ID & "  " & MonitorStr)
     Else
       Return str
@@ -112,8 +112,8 @@ Partial Public Class Frm_GensState
   ''' <param name="btn1">button start</param>
   ''' <param name="btn2">button stop</param>
   Private Sub RemoteOutput(ByVal Index As Mod_Enum_615.Config_3000, ByVal btn1 As Button, ByVal btn2 As Button)
-    ' The on/off button pair is shown only when this output is configured as value 26.
-    If BigConfig_3000.ConfigList(Index).ModValue = 26 Then
+    ' The on/off button pair is shown only when this output is configured as the remote output (RemoteOutputIndex).
+    If BigConfig_3000.ConfigList(Index).ModValue = ParaSet_APC615.RemoteOutputIndex Then
       btn1.Visible = True
       btn2.Visible = True
     Else

@@ -10,9 +10,9 @@ Partial Public Class Frm_GensState
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim i, index As UInt16
         Dim k As Byte
-        Dim VolumeRate As Integer
-        Dim FlowUnit, NbValue, PressUnit As UInt16
-        Dim AlarmCount, CoolCount, IdleCount, WarnCount, EventCount As Byte
+        Dim FullOpenVolume As Integer
+        Dim FlowUnit, VolumeUnit, PressUnit As UInt16
+        Dim AlarmCount, CoolCount, IdleCount, WarnCount, IndicationCount As Byte
         ' The timer stays off while this long update runs, so ticks cannot overlap. The Finally
         ' block turns it back on, even after the early Exit Sub and after any swallowed exception.
         Timer1.Enabled = False
@@ -25,8 +25,8 @@ Partial Public Class Frm_GensState
 
         PressUnit = BigConfig_2000.ConfigList(Config_2000.压力显示单位).ModValue      '压力显示单位
         FlowUnit = BigConfig_2000.ConfigList(Config_2000.瞬时流量单位).ModValue      '瞬时流量单位
-        NbValue = BigConfig_2000.ConfigList(Config_2000.体积流量单位).ModValue      '体积流量单位
-        VolumeRate = BigConfig_2000.ConfigList(Config_2000.进气阀全开容积).ModValue      '进气阀全开容积
+        VolumeUnit = BigConfig_2000.ConfigList(Config_2000.体积流量单位).ModValue      '体积流量单位
+        FullOpenVolume = BigConfig_2000.ConfigList(Config_2000.进气阀全开容积).ModValue      '进气阀全开容积
 
         ' Any exception inside this block ends the tick quietly. Labels not yet reached keep their
         ' previous text, and the Finally still restarts the timer.
@@ -88,26 +88,26 @@ Partial Public Class Frm_GensState
                 LblV_21.Text = "++++%"
             Else
                 If RealTimeData(Realtime.进气阀位置) = 32767 Then
-                    ' Only NbValue 0 and 1 set the text. Any other value leaves LblV_21 showing
+                    ' Only VolumeUnit 0 and 1 set the text. Any other value leaves LblV_21 showing
                     ' the previous tick's text.
-                    If NbValue = (0) Then
+                    If VolumeUnit = (0) Then
                         LblV_21.Text = "++++%"
-                    ElseIf NbValue = (1) Then
+                    ElseIf VolumeUnit = (1) Then
                         LblV_21.Text = "++++%" & "," & "++++L"
                     End If
                 ElseIf RealTimeData(Realtime.进气阀位置) = 32766 Then
-                    If NbValue = (0) Then
+                    If VolumeUnit = (0) Then
                         LblV_21.Text = "####%"
-                    ElseIf NbValue = (1) Then
+                    ElseIf VolumeUnit = (1) Then
                         LblV_21.Text = "####%" & "," & "####L"
                     End If
                 Else
-                    If NbValue = (0) Then
+                    If VolumeUnit = (0) Then
                         LblV_21.Text = RealTimeData(Realtime.进气阀位置) & "%"
-                    ElseIf NbValue = (1) Then
-                        ' Litres are percent * VolumeRate / 100. For example, 40 % of a volume of
+                    ElseIf VolumeUnit = (1) Then
+                        ' Litres are percent * FullOpenVolume / 100. For example, 40 % of a volume of
                         ' 500 shows 200 L.
-                        LblV_21.Text = RealTimeData(Realtime.进气阀位置) & "%" & "," & Format((RealTimeData(Realtime.进气阀位置) * VolumeRate) / 100, "0") & "L"
+                        LblV_21.Text = RealTimeData(Realtime.进气阀位置) & "%" & "," & Format((RealTimeData(Realtime.进气阀位置) * FullOpenVolume) / 100, "0") & "L"
                     End If
                 End If
                 LblC_21.Enabled = True
@@ -135,27 +135,27 @@ Partial Public Class Frm_GensState
             If BigConfig_2000.ConfigList(Config_2000.吸气压力显示开关).ModValue = (0) Then '吸气压力显示开关 0不显示，1显示
                 LblC_23.Enabled = False
                 LblV_23.Enabled = False
-                If PressUnit = 3 Then
+                If PressUnit = Pressure_Unit.MPa Then
                     LblV_23.Text = "++++MPa,++++Bar,++++Psi"
                 Else
                     LblV_23.Text = "++++kPa,++++Bar,++++Psi"
                 End If
             Else
                 If RealTimeData(Realtime.进排气压力2) = 32767 Then
-                    If PressUnit = 3 Then
+                    If PressUnit = Pressure_Unit.MPa Then
                         LblV_23.Text = "++++MPa,++++Bar,++++Psi"
                     Else
                         LblV_23.Text = "++++kPa,++++Bar,++++Psi"
                     End If
                 ElseIf RealTimeData(Realtime.进排气压力2) = 32766 Then
-                    If PressUnit = 3 Then
+                    If PressUnit = Pressure_Unit.MPa Then
                         LblV_23.Text = "####MPa,####Bar,####Psi"
                     Else
                         LblV_23.Text = "####kPa,####Bar,####Psi"
                     End If
                 Else
-                    If PressUnit = 3 Then
-                        ' With PressUnit 3 the reading is in tenths of MPa. For example, 15 shows
+                    If PressUnit = Pressure_Unit.MPa Then
+                        ' With PressUnit MPa the reading is in tenths of MPa. For example, 15 shows
                         ' 1.5 MPa. It is then 1500 kPa, which gives 15.0 Bar and 217.5 Psi.
                         LblV_23.Text = Format((RealTimeData(Realtime.进排气压力2) / 10), "0.0") & "MPa," & Format((RealTimeData(Realtime.进排气压力2) * 1000 / 10 / 100), "0.0#") & "Bar," & Format((RealTimeData(Realtime.进排气压力2) * 1000 / 10 * 0.145), "0.0#") & "Psi"
                     Else
@@ -302,8 +302,7 @@ Partial Public Class Frm_GensState
             ' Controls in Panel_Input are taken by index. Control k is driven by the JianKong36
             ' member named "输入口" plus k+1 plus "状态", so each control needs a matching member, or
             ' Enum.Parse throws.
-            Dim iiii As Byte = (Panel_Input.Controls.Count - 1)
-            For k = 0 To iiii
+            For k = 0 To Panel_Input.Controls.Count - 1
                 LedDisp = Panel_Input.Controls(k)
                 DigitalDisplayN(LedDisp, BitData(JianKong35.远程开关量输入口状态156), CType([Enum].Parse(GetType(JianKong36), "输入口" & CStr(k + 1) & "状态"), JianKong36))
             Next
@@ -321,8 +320,7 @@ Partial Public Class Frm_GensState
             LblC_85.Text = GetOutputString(Config_3000.开关量输出口5设置, 5)
             LblC_86.Text = GetOutputString(Config_3000.开关量输出口6设置, 6)
             Dim LedPic1 As PictureBox
-            Dim kkkk As Byte = (Panel_Output.Controls.Count - 1)
-            For k = 0 To kkkk
+            For k = 0 To Panel_Output.Controls.Count - 1
                 LedPic1 = Panel_Output.Controls(k)
                 ' Controls in Panel_Output map by index to the JianKong38 member named "可编程输出口"
                 ' plus k+1 plus "状态". Adding a control needs a matching enum member.
@@ -499,20 +497,20 @@ Partial Public Class Frm_GensState
             LblV_102.Text = Format(RealTimeData(Realtime.主板日历时), "00") & ":" & Format(RealTimeData(Realtime.主板日历分), "00") & ":" & Format(RealTimeData(Realtime.主板日历秒), "00")
             ' Each active list holds at most 21 entries (indexes 0 to 20), and the counters are
             ' Byte. A 22nd set bit in one category throws out of range, and the catch then shows
-            ' the error and skips the rest of the tick. fault_ASH holds 176 texts, one per bit in 11 words of 16.
-            Dim G_alaInfStr(20), G_faultInfStr(20), G_failTemStr(20), G_warnTemStr(20), G_evenTemStr(20), fault_ASH(175) As String
+            ' the error and skips the rest of the tick. AlarmTexts holds 176 texts, one per bit in 11 words of 16.
+            Dim ShutdownItems(20), CoolItems(20), IdleItems(20), WarnItems(20), IndicationItems(20), AlarmTexts(175) As String
 
             If (Language = _Language.Chinese) Then
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.ShutDown_C(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.ShutDown_C(index)
                 Next index
             ElseIf (Language = _Language.ChineseTraditional) Then
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.ShutDown_TW(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.ShutDown_TW(index)
                 Next index
             Else
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.ShutDown_E(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.ShutDown_E(index)
                 Next index
             End If
             BitDataN(BitData(0), 1)
@@ -522,7 +520,7 @@ Partial Public Class Frm_GensState
             For index = 0 To 10
                 For i = 0 To 15
                     If BitDataN(BitData(index + 1), i) = True Then
-                        G_alaInfStr(AlarmCount) = UserConfiguredStr(1, index * 16 + i, fault_ASH(index * 16 + i))
+                        ShutdownItems(AlarmCount) = UserConfiguredStr(1, index * 16 + i, AlarmTexts(index * 16 + i))
                         AlarmCount = AlarmCount + 1
                     End If
                 Next
@@ -545,14 +543,14 @@ Partial Public Class Frm_GensState
                 ' only when one differs, so an unchanged list is not cleared every tick and keeps
                 ' its selection.
                 For i = 0 To 20
-                    If (Alarms1Str(i) <> G_alaInfStr(i)) Then
+                    If (Alarms1Str(i) <> ShutdownItems(i)) Then
                         ListBox1.Items.Clear()
                         ' Because the arrays are declared inside this method, every tick makes new
                         ' ones. Keeping this reference does not tie it to the next tick's
                         ' contents.
-                        Alarms1Str = G_alaInfStr
+                        Alarms1Str = ShutdownItems
                         For index = 1 To AlarmCount
-                            ListBox1.Items.Add(G_alaInfStr(index - 1))
+                            ListBox1.Items.Add(ShutdownItems(index - 1))
                         Next index
                         Exit For
                     End If
@@ -564,19 +562,19 @@ Partial Public Class Frm_GensState
 
             ' ReDim without Preserve empties the array to 64 slots (four words of 16 bits) before
             ' the cool-down texts are loaded.
-            ReDim fault_ASH(63)
+            ReDim AlarmTexts(63)
 
             If (Language = _Language.Chinese) Then
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.CoolShutdown_C(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.CoolShutdown_C(index)
                 Next index
             ElseIf (Language = _Language.ChineseTraditional) Then
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.CoolShutdown_TW(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.CoolShutdown_TW(index)
                 Next index
             Else
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.CoolShutdown_E(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.CoolShutdown_E(index)
                 Next index
             End If
 
@@ -585,7 +583,7 @@ Partial Public Class Frm_GensState
             For index = 0 To 3
                 For i = 0 To 15
                     If BitDataN(BitData(index + 12), i) = True Then
-                        G_faultInfStr(CoolCount) = fault_ASH(index * 16 + i)
+                        CoolItems(CoolCount) = AlarmTexts(index * 16 + i)
                         CoolCount = CoolCount + 1
                     End If
                 Next
@@ -604,11 +602,11 @@ Partial Public Class Frm_GensState
                 End If
 
                 For i = 0 To 20
-                    If (Alarms2Str(i) <> G_faultInfStr(i)) Then
+                    If (Alarms2Str(i) <> CoolItems(i)) Then
                         ListBox2.Items.Clear()
-                        Alarms2Str = G_faultInfStr
+                        Alarms2Str = CoolItems
                         For index = 1 To CoolCount
-                            ListBox2.Items.Add(G_faultInfStr(index - 1))
+                            ListBox2.Items.Add(CoolItems(index - 1))
                         Next index
                         Exit For
                     End If
@@ -618,19 +616,19 @@ Partial Public Class Frm_GensState
                 Lbl_Alarm2.Visible = False
             End If
 
-            ReDim fault_ASH(63)
+            ReDim AlarmTexts(63)
 
             If (Language = _Language.Chinese) Then
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.FaultIdle_C(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.FaultIdle_C(index)
                 Next index
             ElseIf (Language = _Language.ChineseTraditional) Then
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.FaultIdle_TW(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.FaultIdle_TW(index)
                 Next index
             Else
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.FaultIdle_E(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.FaultIdle_E(index)
                 Next index
             End If
 
@@ -639,7 +637,7 @@ Partial Public Class Frm_GensState
                     ' Idle-fault bits are in BitData words 16 to 19, and the table text is used
                     ' directly.
                     If BitDataN(BitData(index + 16), i) = True Then
-                        G_failTemStr(IdleCount) = fault_ASH(index * 16 + i)
+                        IdleItems(IdleCount) = AlarmTexts(index * 16 + i)
                         IdleCount = IdleCount + 1
                     End If
                 Next
@@ -657,11 +655,11 @@ Partial Public Class Frm_GensState
                 End If
 
                 For i = 0 To 20
-                    If (Alarms3Str(i) <> G_failTemStr(i)) Then
+                    If (Alarms3Str(i) <> IdleItems(i)) Then
                         ListBox3.Items.Clear()
-                        Alarms3Str = G_failTemStr
+                        Alarms3Str = IdleItems
                         For index = 1 To IdleCount
-                            ListBox3.Items.Add(G_failTemStr(index - 1))
+                            ListBox3.Items.Add(IdleItems(index - 1))
                         Next index
                         Exit For
                     End If
@@ -672,25 +670,25 @@ Partial Public Class Frm_GensState
             End If
 
             ' Warnings again need 176 texts, for 11 words in BitData 20 to 30.
-            ReDim fault_ASH(175)
+            ReDim AlarmTexts(175)
             If (Language = _Language.Chinese) Then
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.Warn_C(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.Warn_C(index)
                 Next index
             ElseIf (Language = _Language.ChineseTraditional) Then
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.Warn_TW(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.Warn_TW(index)
                 Next index
             Else
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.Warn_E(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.Warn_E(index)
                 Next index
             End If
 
             For index = 0 To 10
                 For i = 0 To 15
                     If BitDataN(BitData(index + 20), i) = True Then
-                        G_warnTemStr(WarnCount) = UserConfiguredStr(4, index * 16 + i, fault_ASH(index * 16 + i))
+                        WarnItems(WarnCount) = UserConfiguredStr(4, index * 16 + i, AlarmTexts(index * 16 + i))
                         WarnCount = WarnCount + 1
                     End If
                 Next
@@ -707,11 +705,11 @@ Partial Public Class Frm_GensState
                 End If
 
                 For i = 0 To 20
-                    If (Alarms4Str(i) <> G_warnTemStr(i)) Then
+                    If (Alarms4Str(i) <> WarnItems(i)) Then
                         ListBox4.Items.Clear()
-                        Alarms4Str = G_warnTemStr
+                        Alarms4Str = WarnItems
                         For index = 1 To WarnCount
-                            ListBox4.Items.Add(G_warnTemStr(index - 1))
+                            ListBox4.Items.Add(WarnItems(index - 1))
                         Next index
                         Exit For
                     End If
@@ -721,19 +719,19 @@ Partial Public Class Frm_GensState
                 Lbl_Alarm4.Visible = False
             End If
 
-            ReDim fault_ASH(63)
+            ReDim AlarmTexts(63)
 
             If (Language = _Language.Chinese) Then
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.Indicate_C(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.Indicate_C(index)
                 Next index
             ElseIf (Language = _Language.ChineseTraditional) Then
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.Indicate_TW(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.Indicate_TW(index)
                 Next index
             Else
-                For index = 0 To UBound(fault_ASH)
-                    fault_ASH(index) = ParaSet_APC615.Indicate_E(index)
+                For index = 0 To UBound(AlarmTexts)
+                    AlarmTexts(index) = ParaSet_APC615.Indicate_E(index)
                 Next index
             End If
 
@@ -741,15 +739,15 @@ Partial Public Class Frm_GensState
                 For i = 0 To 15
                     ' Event bits are in BitData words 31 to 34.
                     If BitDataN(BitData(index + 31), i) = True Then
-                        G_evenTemStr(EventCount) = UserConfiguredStr(5, index * 16 + i, fault_ASH(index * 16 + i))
-                        EventCount = EventCount + 1
+                        IndicationItems(IndicationCount) = UserConfiguredStr(5, index * 16 + i, AlarmTexts(index * 16 + i))
+                        IndicationCount = IndicationCount + 1
                     End If
                 Next
             Next
-            If (EventCount > 0) Then
+            If (IndicationCount > 0) Then
                 ListBox5.Visible = True
                 Lbl_Alarm5.Visible = True
-                Lbl_Alarm5.Text = AlarmLbl(4) & "(" & (EventCount) & ")"
+                Lbl_Alarm5.Text = AlarmLbl(4) & "(" & (IndicationCount) & ")"
                 If Lbl_Alarm5.BackColor = Color.LimeGreen Then
                     Lbl_Alarm5.BackColor = Color.White
                     Lbl_Alarm5.ForeColor = Color.LimeGreen
@@ -758,11 +756,11 @@ Partial Public Class Frm_GensState
                     Lbl_Alarm5.ForeColor = Color.White
                 End If
                 For i = 0 To 20
-                    If (Alarms5Str(i) <> G_evenTemStr(i)) Then
+                    If (Alarms5Str(i) <> IndicationItems(i)) Then
                         ListBox5.Items.Clear()
-                        Alarms5Str = G_evenTemStr
-                        For index = 1 To EventCount
-                            ListBox5.Items.Add(G_evenTemStr(index - 1))
+                        Alarms5Str = IndicationItems
+                        For index = 1 To IndicationCount
+                            ListBox5.Items.Add(IndicationItems(index - 1))
                         Next index
                         Exit For
                     End If
