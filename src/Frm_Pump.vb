@@ -50,53 +50,53 @@ Public Class Frm_Pump
             Else
                 ' Throughout this form, 32767 is shown as "++++" and 32766 as "####" in place of a
                 ' number.
-                If RealTimeData(92) = 32767 Then
+                If RealTimeData(JianKong.扬程) = 32767 Then
                     LblV_18.Text = "++++ m"
-                ElseIf RealTimeData(92) = 32766 Then
+                ElseIf RealTimeData(JianKong.扬程) = 32766 Then
                     LblV_18.Text = "#### m"
                 Else
-                    LblV_18.Text = RealTimeData(92) & " m"
+                    LblV_18.Text = RealTimeData(JianKong.扬程) & " m"
                 End If
-                If RealTimeData(98) = 32767 Then
+                If RealTimeData(JianKong.水泵流量) = 32767 Then
                     LblV_19.Text = "++++" & FlowUnit
-                ElseIf RealTimeData(98) = 32766 Then
+                ElseIf RealTimeData(JianKong.水泵流量) = 32766 Then
                     LblV_19.Text = "####" & FlowUnit
                 Else
-                    LblV_19.Text = RealTimeData(98) & FlowUnit                      '输入单位
+                    LblV_19.Text = RealTimeData(JianKong.水泵流量) & FlowUnit                      '输入单位
                 End If
-                ' Total flow spans two 16-bit words, with 156 as the high word and 155 as the low
-                ' word. For example, 1 and 500 give 65536 + 500 = 66036 m³.
-                LblV_20.Text = ((CUInt(RealTimeData(156)) << 16) + (RealTimeData(155))) & " m³"              '累计流量
+                ' Total flow spans two 16-bit words, with 累计流量高 as the high word and 累计流量低 as
+                ' the low word. For example, 1 and 500 give 65536 + 500 = 66036 m³.
+                LblV_20.Text = ((CUInt(RealTimeData(JianKong.累计流量高)) << 16) + (RealTimeData(JianKong.累计流量低))) & " m³"              '累计流量
 
                 '2#传感器信息---------------------------------------------------------       
 
                 If BigConfig_2000.ConfigList(146).ModValue = 0 Then   '出水压力
                     LblC_23.Enabled = False
                     LblV_23.Enabled = False
-                    If PressUnit = 3 Then
+                    If PressUnit = Pressure_Unit.MPa Then
                         LblV_23.Text = "++++MPa,++++Bar,++++Psi"
                     Else
                         LblV_23.Text = "++++kPa,++++Bar,++++Psi"
                     End If
                 Else
                     If RealTimeData(130) = 32767 Then
-                        If PressUnit = 3 Then
+                        If PressUnit = Pressure_Unit.MPa Then
                             LblV_23.Text = "++++MPa,++++Bar,++++Psi"
                         Else
                             LblV_23.Text = "++++kPa,++++Bar,++++Psi"
                         End If
 
                     ElseIf RealTimeData(130) = 32766 Then
-                        If PressUnit = 3 Then
+                        If PressUnit = Pressure_Unit.MPa Then
                             LblV_23.Text = "####MPa,####Bar,####Psi"
                         Else
                             LblV_23.Text = "####kPa,####Bar,####Psi"
                         End If
 
                     Else
-                        ' With unit 3 the raw value is in 0.1 MPa. For example, 15 gives 1.5MPa,
+                        ' With MPa the raw value is in 0.1 MPa. For example, 15 gives 1.5MPa,
                         ' 15.0Bar and 1500 × 0.145 = 217.5Psi.
-                        If PressUnit = 3 Then
+                        If PressUnit = Pressure_Unit.MPa Then
                             LblV_23.Text = Format(RealTimeData(130) / 10, "0.0") _
                                 & "MPa," & Format((RealTimeData(130) * 1000 / 10) / 100, "0.0#") _
                                 & "Bar," & Format((RealTimeData(130) * 1000 / 10) * 0.145, "0.0#") & "Psi"
@@ -114,7 +114,7 @@ Public Class Frm_Pump
 
                 '2#传感器信息---------------------------------------------------------       
                 If Trim(Monitor_string.传感器5字符串) = "" Then
-                    If BigConfig_4300.ConfigList(5).ModValue = 1 Then
+                    If BigConfig_4300.ConfigList(Config_4300.调速稳定对象).ModValue = 1 Then
                         If Language = _Language.Chinese Then
                             LblC_25.Text = "进水压力"
                         ElseIf Language = _Language.ChineseTraditional Then
@@ -212,7 +212,7 @@ Public Class Frm_Pump
     End Sub
 
     ''' <summary>
-    ''' Any language other than Chinese or Taiwan gets the English captions.
+    ''' Any language other than Chinese or ChineseTraditional gets the English captions.
     ''' </summary>
     Private Sub Linguister()
         If Language = _Language.Chinese Then
