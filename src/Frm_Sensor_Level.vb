@@ -41,24 +41,24 @@ Public Class Frm_Sensor_Level
         Try
             ' A stored value outside a combo box's item list selects nothing, and WriteValue then
             ' keeps that stored value, so the lines below still load.
-            ComboBox1.SelectedIndex = If(Define_APC615.BigConfig_2000.ConfigList(53).IndataValue < ComboBox1.Items.Count, Define_APC615.BigConfig_2000.ConfigList(53).IndataValue, -1)
-            ComboBox2.SelectedIndex = If(Define_APC615.BigConfig_2000.ConfigList(54).IndataValue < ComboBox2.Items.Count, Define_APC615.BigConfig_2000.ConfigList(54).IndataValue, -1)
-            ComboBox3.SelectedIndex = If(Define_APC615.BigConfig_2000.ConfigList(55).IndataValue < ComboBox3.Items.Count, Define_APC615.BigConfig_2000.ConfigList(55).IndataValue, -1)
-            EditConfig_7.CValue = Define_APC615.BigConfig_2000.ConfigList(96).IndataValue
+            ComboBox1.SelectedIndex = If(Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2曲线类型).IndataValue < ComboBox1.Items.Count, Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2曲线类型).IndataValue, -1)
+            ComboBox2.SelectedIndex = If(Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2开路动作).IndataValue < ComboBox2.Items.Count, Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2开路动作).IndataValue, -1)
+            ComboBox3.SelectedIndex = If(Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2显示单位).IndataValue < ComboBox3.Items.Count, Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2显示单位).IndataValue, -1)
+            EditConfig_7.CValue = Define_APC615.BigConfig_2000.ConfigList(Config_2000.油箱容积).IndataValue
 
-            CheckBox3.Checked = (Define_APC615.BigConfig_2000.ConfigList(59).IndataValue <> 0)
-            EditConfig_8.CValue = Define_APC615.BigConfig_2000.ConfigList(60).IndataValue
-            EditConfig_9.CValue = Define_APC615.BigConfig_2000.ConfigList(61).IndataValue
+            CheckBox3.Checked = (Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2下限停机值使能).IndataValue <> 0)
+            EditConfig_8.CValue = Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2下限停机值阈值或百分比).IndataValue
+            EditConfig_9.CValue = Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2下限停机值延时值).IndataValue
 
-            CheckBox1.Checked = (Define_APC615.BigConfig_2000.ConfigList(66).IndataValue <> 0)
-            EditConfig_1.CValue = Define_APC615.BigConfig_2000.ConfigList(67).IndataValue
-            EditConfig_2.CValue = Define_APC615.BigConfig_2000.ConfigList(68).IndataValue
-            EditConfig_3.CValue = Define_APC615.BigConfig_2000.ConfigList(69).IndataValue
+            CheckBox1.Checked = (Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2下限警告值使能).IndataValue <> 0)
+            EditConfig_1.CValue = Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2下限警告值阈值或百分比).IndataValue
+            EditConfig_2.CValue = Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2下限警告值返回值或百分比).IndataValue
+            EditConfig_3.CValue = Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2下限警告值延时值).IndataValue
 
-            CheckBox2.Checked = (Define_APC615.BigConfig_2000.ConfigList(97).IndataValue <> 0)
-            EditConfig_4.CValue = Define_APC615.BigConfig_2000.ConfigList(98).IndataValue
-            EditConfig_5.CValue = Define_APC615.BigConfig_2000.ConfigList(99).IndataValue
-            EditConfig_6.CValue = Define_APC615.BigConfig_2000.ConfigList(100).IndataValue
+            CheckBox2.Checked = (Define_APC615.BigConfig_2000.ConfigList(Config_2000.燃油泵控制内容警告使能).IndataValue <> 0)
+            EditConfig_4.CValue = Define_APC615.BigConfig_2000.ConfigList(Config_2000.燃油泵控制内容警告阈值或百分比).IndataValue
+            EditConfig_5.CValue = Define_APC615.BigConfig_2000.ConfigList(Config_2000.燃油泵控制内容警告返回值或百分比).IndataValue
+            EditConfig_6.CValue = Define_APC615.BigConfig_2000.ConfigList(Config_2000.燃油泵控制内容警告延时值).IndataValue
         Catch ex
             MsgBox(ex.Message + vbCr + "Error:" + Me.Name + ".ReadValue", MsgBoxStyle.Critical)
         End Try
@@ -66,25 +66,25 @@ Public Class Frm_Sensor_Level
     Private Sub WriteValue()
         ' There is no Try here, so an error while closing or re-enabling is not caught in this
         ' method.
-        If ComboBox1.SelectedIndex >= 0 Then Define_APC615.BigConfig_2000.ConfigList(53).IndataValue = ComboBox1.SelectedIndex
-        If ComboBox2.SelectedIndex >= 0 Then Define_APC615.BigConfig_2000.ConfigList(54).IndataValue = ComboBox2.SelectedIndex
-        If ComboBox3.SelectedIndex >= 0 Then Define_APC615.BigConfig_2000.ConfigList(55).IndataValue = ComboBox3.SelectedIndex
-        Define_APC615.BigConfig_2000.ConfigList(96).IndataValue = EditConfig_7.CValue
+        If ComboBox1.SelectedIndex >= 0 Then Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2曲线类型).IndataValue = ComboBox1.SelectedIndex
+        If ComboBox2.SelectedIndex >= 0 Then Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2开路动作).IndataValue = ComboBox2.SelectedIndex
+        If ComboBox3.SelectedIndex >= 0 Then Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2显示单位).IndataValue = ComboBox3.SelectedIndex
+        Define_APC615.BigConfig_2000.ConfigList(Config_2000.油箱容积).IndataValue = EditConfig_7.CValue
 
         ' Flags are stored as 1 or 0. ReadValue treats any nonzero value as checked.
-        Define_APC615.BigConfig_2000.ConfigList(59).IndataValue = IIf(CheckBox3.Checked = True, 1, 0)
-        Define_APC615.BigConfig_2000.ConfigList(60).IndataValue = EditConfig_8.CValue
-        Define_APC615.BigConfig_2000.ConfigList(61).IndataValue = EditConfig_9.CValue
+        Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2下限停机值使能).IndataValue = IIf(CheckBox3.Checked = True, 1, 0)
+        Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2下限停机值阈值或百分比).IndataValue = EditConfig_8.CValue
+        Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2下限停机值延时值).IndataValue = EditConfig_9.CValue
 
-        Define_APC615.BigConfig_2000.ConfigList(66).IndataValue = IIf(CheckBox1.Checked = True, 1, 0)
-        Define_APC615.BigConfig_2000.ConfigList(67).IndataValue = EditConfig_1.CValue
-        Define_APC615.BigConfig_2000.ConfigList(68).IndataValue = EditConfig_2.CValue
-        Define_APC615.BigConfig_2000.ConfigList(69).IndataValue = EditConfig_3.CValue
+        Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2下限警告值使能).IndataValue = IIf(CheckBox1.Checked = True, 1, 0)
+        Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2下限警告值阈值或百分比).IndataValue = EditConfig_1.CValue
+        Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2下限警告值返回值或百分比).IndataValue = EditConfig_2.CValue
+        Define_APC615.BigConfig_2000.ConfigList(Config_2000.传感器2下限警告值延时值).IndataValue = EditConfig_3.CValue
 
-        Define_APC615.BigConfig_2000.ConfigList(97).IndataValue = IIf(CheckBox2.Checked = True, 1, 0)
-        Define_APC615.BigConfig_2000.ConfigList(98).IndataValue = EditConfig_4.CValue
-        Define_APC615.BigConfig_2000.ConfigList(99).IndataValue = EditConfig_5.CValue
-        Define_APC615.BigConfig_2000.ConfigList(100).IndataValue = EditConfig_6.CValue
+        Define_APC615.BigConfig_2000.ConfigList(Config_2000.燃油泵控制内容警告使能).IndataValue = IIf(CheckBox2.Checked = True, 1, 0)
+        Define_APC615.BigConfig_2000.ConfigList(Config_2000.燃油泵控制内容警告阈值或百分比).IndataValue = EditConfig_4.CValue
+        Define_APC615.BigConfig_2000.ConfigList(Config_2000.燃油泵控制内容警告返回值或百分比).IndataValue = EditConfig_5.CValue
+        Define_APC615.BigConfig_2000.ConfigList(Config_2000.燃油泵控制内容警告延时值).IndataValue = EditConfig_6.CValue
 
 
     End Sub
@@ -108,7 +108,7 @@ Public Class Frm_Sensor_Level
         Curve_Caption = Me.Text
         ' These shared values are the only inputs this handler gives the curve window. They must
         ' be set before ShowDialog.
-        Curve_Type = 2
+        Curve_Type = CurveType.液位曲线
         Curve_CommBox = ComboBox1
         Curve_Window.ShowDialog()
         Curve_Window.Close()
@@ -154,7 +154,7 @@ Public Class Frm_Sensor_Level
     End Sub
 
     Private Sub Linguister()
-        ' Any language other than C or TW falls back to English.
+        ' Any language other than Chinese or ChineseTraditional falls back to English.
         If APC.Common.Language = APC.Common._Language.Chinese Then
             '组态燃油位传感器
             GroupBox1.Text = "燃油位传感器"
