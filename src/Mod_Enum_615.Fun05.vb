@@ -1,6 +1,6 @@
 Partial Module Mod_Enum_615
 
-    '------------------------------------------------------------------------08-28添加
+    '----Fun05----
 
     Public JianKongAddr As UShort = &H30
 
