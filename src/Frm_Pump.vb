@@ -29,7 +29,8 @@ Public Class Frm_Pump
         Dim PressUnit As UInt16
         Timer1.Enabled = False
         PressUnit = BigConfig_2000.ConfigList(Config_2000.压力显示单位).ModValue      '压力显示单位
-        ComCmd.RModeConfig = True
+        ' While a configuration read or write waits, step 3 may clear RModeConfig so that steps 6 and 7 run.
+        If ComCmd.RConfig = False And ComCmd.WConfig = False Then ComCmd.RModeConfig = True
         Try
             Panel1.Visible = True
             '控制方式显示

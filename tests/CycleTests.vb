@@ -39,6 +39,25 @@ Public Class CycleTests
     End Sub
 
     <Fact>
+    Public Sub ReadConfigurationRunsWhileThePumpPageTicks()
+        Using F As New Frm_Pump
+            F.Show()
+            ComCmd.RConfig = True
+            For N As Integer = 3 To 5
+                CallPrivate(F, "Timer1_Tick")
+                RunStep(N)
+            Next
+            CallPrivate(F, "Timer1_Tick")
+            Dim Shown = WithDialogs(Sub() RunStep(6))
+            Assert.Equal({Info(info_Text.读取配置完成)}, Shown)
+            Assert.False(ComCmd.RConfig)
+            CallPrivate(F, "Timer1_Tick")
+            Assert.True(ComCmd.RModeConfig)
+            F.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub WriteConfigurationSendsOnlyTheChangedValue()
         ComCmd.RConfig = True
         WithDialogs(Sub() RunStep(6))
