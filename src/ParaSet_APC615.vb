@@ -30,9 +30,7 @@ Module ParaSet_APC615
     ''' The message text in the current language.
     ''' </summary>
     Public Function Info(ByVal t As info_Text) As String
-        If APC.Common.Language = APC.Common._Language.Chinese Then Return Info_C(t)
-        If APC.Common.Language = APC.Common._Language.ChineseTraditional Then Return Info_TW(t)
-        Return Info_E(t)
+        Return LangText(Info_C, Info_TW, Info_E)(t)
     End Function
 #End Region
 
