@@ -28,8 +28,8 @@ Partial Public Class Frm_GensState
         VolumeUnit = BigConfig_2000.ConfigList(Config_2000.体积流量单位).ModValue      '体积流量单位
         FullOpenVolume = BigConfig_2000.ConfigList(Config_2000.进气阀全开容积).ModValue      '进气阀全开容积
 
-        ' Any exception inside this block ends the tick quietly. Labels not yet reached keep their
-        ' previous text, and the Finally still restarts the timer.
+        ' Any exception inside this block ends the tick and is shown in a message box. Labels not yet
+        ' reached keep their previous text, and the Finally still restarts the timer.
         Try
             ' On a communication error the view is reset and GroupBox3 is disabled. The tick then
             ' stops here, with the timer restarted by the Finally block.
